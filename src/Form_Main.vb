@@ -242,7 +242,7 @@ Public Class Form_Main
             Me.TextBox_PatInfo4.Text = ""
             Me.TextBox_PatInfo5.Text = ""
             Me.Patient_Pic.SizeMode = PictureBoxSizeMode.Zoom
-            Dim wkDir As String = My.Application.Info.DirectoryPath & "\WhiteImage.jpg"
+            Dim wkDir As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "WhiteImage.jpg")
             ' WhiteImage.jpg must exist in the program folder.
             Me.Patient_Pic.Image = Image.FromFile(wkDir)
             CurrentPatient.GlobalID = EMPTYSTR
@@ -318,7 +318,7 @@ Public Class Form_Main
             Me.TextBox_PatInfo3.Text = ""
             Me.TextBox_PatInfo4.Text = ""
             Me.TextBox_PatInfo5.Text = ""
-            Me.Patient_Pic.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\WhiteImage.jpg")
+            Me.Patient_Pic.Image = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "WhiteImage.jpg"))
 
             ' データ一覧の表示を消す
             Me.ResultView.Items.Clear()
@@ -356,9 +356,9 @@ Public Class Form_Main
                         ' 写真ファイルが無い場合には no Image.jpg に差し替え
                         ' 見つからない場合は手術状況を表示するのを止める
                         If Torveno_INI.INI_Language = 0 Then
-                            wkFName = Torveno_INI.INI_DataPath & "\picture\NOImage.jpg"
+                            wkFName = IO.Path.Combine(Torveno_INI.INI_DataPath, "picture", "NOImage.jpg")
                         Else
-                            wkFName = Torveno_INI.INI_DataPath & "\picture\NOImage_en.jpg"
+                            wkFName = IO.Path.Combine(Torveno_INI.INI_DataPath, "picture", "NOImage_en.jpg")
                         End If
                         ' When even the placeholder is missing, the previous picture stays on
                         ' screen.
@@ -371,9 +371,9 @@ Public Class Form_Main
                 With Patient_Pic
                     .SizeMode = PictureBoxSizeMode.Zoom
                     If Torveno_INI.INI_Language = 0 Then
-                        wkFNmae2 = Torveno_INI.INI_DataPath & "\picture\NOImage.jpg"
+                        wkFNmae2 = IO.Path.Combine(Torveno_INI.INI_DataPath, "picture", "NOImage.jpg")
                     Else
-                        wkFNmae2 = Torveno_INI.INI_DataPath & "\picture\NOImage_en.jpg"
+                        wkFNmae2 = IO.Path.Combine(Torveno_INI.INI_DataPath, "picture", "NOImage_en.jpg")
                     End If
                     If (Dir(wkFNmae2) <> "") Then
                         .Image = Image.FromFile(wkFNmae2)
@@ -624,7 +624,7 @@ Public Class Form_Main
             Dim outData As OutTestData
             Dim wk1 As Long
             Dim wkTestDate As String
-            Dim wk2 As Integer
+            Dim wk2 As DateInterval
 
             ' データは　GlobalID　がなければ表示しない
             ' 結果一覧に追加
@@ -1321,14 +1321,14 @@ Public Class Form_Main
             '閉じた多角形を線分色付き
             g.DrawPolygon(Pens.LightGray, smallpoly)
             g.FillPolygon(Brushes.LightGray, smallpoly)
-            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, Torveno_norm(i).MAX * division_yoko, Torveno_norm(i + 1).Week * line_tate, Torveno_norm(i + 1).MAX * division_yoko)
-            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, Torveno_norm(i).MIN * division_yoko, Torveno_norm(i + 1).Week * line_tate, Torveno_norm(i + 1).MIN * division_yoko)
+            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, CSng(Torveno_norm(i).MAX * division_yoko), Torveno_norm(i + 1).Week * line_tate, CSng(Torveno_norm(i + 1).MAX * division_yoko))
+            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, CSng(Torveno_norm(i).MIN * division_yoko), Torveno_norm(i + 1).Week * line_tate, CSng(Torveno_norm(i + 1).MIN * division_yoko))
         Next
 
         'X軸の目盛代わりの細い線を書き込む
         For i As Integer = 0 To 6
             ' Vertical guide at each norm month, drawn only up to that month's MAX.
-            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, 0, Torveno_norm(i).Week * line_tate, Torveno_norm(i).MAX * division_yoko)
+            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, 0, Torveno_norm(i).Week * line_tate, CSng(Torveno_norm(i).MAX * division_yoko))
         Next
 
         '結果値のプロットとその接続を書き込む。
@@ -1353,14 +1353,14 @@ Public Class Form_Main
                                 If Score_On_Gragh(i).Week <> -1 Then
                                     ' Markers are centred on the point. With pen_size 10 the box
                                     ' starts 5 px left of and 5 px below the value.
-                                    g.FillEllipse(Brushes.Red, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
-                                    g.DrawEllipse(Pens.Black, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
+                                    g.FillEllipse(Brushes.Red, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.DrawEllipse(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
 
                                     ' The counter is non-zero once this hand-and-side series has a
                                     ' point, so each new point is joined to the previous one of
                                     ' the same series.
                                     If Score_On_RightHand_Right_Side Then
-                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * line_tate, Score_On_Gragh(i).Score * division_yoko, LastScore_On_RightHand_Right_Side.X, LastScore_On_RightHand_Right_Side.Y)
+                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_RightHand_Right_Side.X, LastScore_On_RightHand_Right_Side.Y)
                                     End If
                                     Score_On_RightHand_Right_Side += 1
                                     LastScore_On_RightHand_Right_Side.X = Score_On_Gragh(i).Week * line_tate
@@ -1370,10 +1370,10 @@ Public Class Form_Main
                         Case My.Resources.Side1
                             If Score_On_Gragh(i).Score <> -1 Then
                                 If Score_On_Gragh(i).Week <> -1 Then
-                                    g.FillRectangle(Brushes.Red, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
-                                    g.DrawRectangle(Pens.Black, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
+                                    g.FillRectangle(Brushes.Red, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.DrawRectangle(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
                                     If Score_On_RightHand_Left_Side Then
-                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * line_tate, Score_On_Gragh(i).Score * division_yoko, LastScore_On_RightHand_Left_Side.X, LastScore_On_RightHand_Left_Side.Y)
+                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_RightHand_Left_Side.X, LastScore_On_RightHand_Left_Side.Y)
                                     End If
                                     Score_On_RightHand_Left_Side += 1
                                     LastScore_On_RightHand_Left_Side.X = Score_On_Gragh(i).Week * line_tate
@@ -1386,10 +1386,10 @@ Public Class Form_Main
                         Case My.Resources.Side0
                             If Score_On_Gragh(i).Score <> -1 Then
                                 If Score_On_Gragh(i).Week <> -1 Then
-                                    g.FillEllipse(Brushes.Blue, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
-                                    g.DrawEllipse(Pens.Black, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
+                                    g.FillEllipse(Brushes.Blue, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.DrawEllipse(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
                                     If Score_On_LeftHand_Right_Side Then
-                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * line_tate, Score_On_Gragh(i).Score * division_yoko, LastScore_On_LeftHand_Right_Side.X, LastScore_On_LeftHand_Right_Side.Y)
+                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_LeftHand_Right_Side.X, LastScore_On_LeftHand_Right_Side.Y)
                                     End If
                                     Score_On_LeftHand_Right_Side += 1
                                     LastScore_On_LeftHand_Right_Side.X = Score_On_Gragh(i).Week * line_tate
@@ -1399,10 +1399,10 @@ Public Class Form_Main
                         Case My.Resources.Side1
                             If Score_On_Gragh(i).Score <> -1 Then
                                 If Score_On_Gragh(i).Week <> -1 Then
-                                    g.FillRectangle(Brushes.Blue, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
-                                    g.DrawRectangle(Pens.Black, Score_On_Gragh(i).Week * line_tate - pen_size / 2, Score_On_Gragh(i).Score * division_yoko - pen_size / 2, pen_size, pen_size)
+                                    g.FillRectangle(Brushes.Blue, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.DrawRectangle(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
                                     If Score_On_LeftHand_Left_Side Then
-                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * line_tate, Score_On_Gragh(i).Score * division_yoko, LastScore_On_LeftHand_Left_Side.X, LastScore_On_LeftHand_Left_Side.Y)
+                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_LeftHand_Left_Side.X, LastScore_On_LeftHand_Left_Side.Y)
                                     End If
                                     Score_On_LeftHand_Left_Side += 1
                                     LastScore_On_LeftHand_Left_Side.X = Score_On_Gragh(i).Week * line_tate

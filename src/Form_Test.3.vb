@@ -32,7 +32,7 @@ Partial Public Class Form_Test
             ' DateDiff by month counts month boundaries crossed, not whole months. The last day of
             ' one month to the first of the next gives 1. The text date is parsed back using the
             ' current culture.
-            Item01 = DateDiff(DateInterval.Month, mOpeDate, TextBox_Test02.Text, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            Item01 = DateDiff(DateInterval.Month, mOpeDate, CDate(TextBox_Test02.Text), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
             TextBox2.Text = CStr(Item01)
             ' On a new test every score control starts disabled.
             DisableButton()
