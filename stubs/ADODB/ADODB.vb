@@ -39,11 +39,6 @@ Public Class Connection
         Db = New SqliteConnection("Data Source=" & file & ";FailIfMissing=True")
         Db.Open()
     End Sub
-
-    Public Sub Close()
-        If Db IsNot Nothing Then Db.Close()
-        Db = Nothing
-    End Sub
 End Class
 
 Public Class Field
@@ -54,12 +49,6 @@ Public Class Field
         mRs = rs
         mIndex = index
     End Sub
-
-    Public ReadOnly Property Name As String
-        Get
-            Return mRs.Names(mIndex)
-        End Get
-    End Property
 
     Public Property Value As Object
         Get
@@ -77,12 +66,6 @@ Public Class Fields
     Friend Sub New(rs As Recordset)
         mRs = rs
     End Sub
-
-    Public ReadOnly Property Count As Integer
-        Get
-            Return mRs.Names.Count
-        End Get
-    End Property
 
     Default Public ReadOnly Property Item(index As Object) As Field
         Get

@@ -45,7 +45,16 @@ Namespace Mitov.VideoLab
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
-        Public Overridable Property Enabled As Boolean = True
+        Private mOn As Boolean = True
+
+        Public Overridable Property Enabled As Boolean
+            Get
+                Return mOn
+            End Get
+            Set(value As Boolean)
+                mOn = value
+            End Set
+        End Property
         Public Property EnablePin As Pin
         Public Property Threading As SignalLab.Threading
 
@@ -146,7 +155,7 @@ Namespace Mitov.VideoLab
             End Get
             Set(value As SinkPin)
                 mPin = value
-                If value IsNot Nothing Then value.Receiver = AddressOf Show
+                If value IsNot Nothing Then value.Receiver = AddressOf ShowFrame
             End Set
         End Property
 
@@ -157,7 +166,7 @@ Namespace Mitov.VideoLab
             End Get
         End Property
 
-        Private Sub Show(frame As Bitmap)
+        Private Sub ShowFrame(frame As Bitmap)
             Dim old As Bitmap = mFrame
             mFrame = New Bitmap(frame)
             If old IsNot Nothing Then old.Dispose()
