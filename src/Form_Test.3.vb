@@ -118,6 +118,7 @@ Partial Public Class Form_Test
                 ComboBox_MMT01.SelectedIndex = .Fields("MMT_01").Value
                 ComboBox_MMT02.SelectedIndex = .Fields("MMT_02").Value
                 ComboBox_MMT03.SelectedIndex = .Fields("MMT_03").Value
+                ComboBox_MMT04.SelectedIndex = .Fields("MMT_04").Value
                 ' Jamar is restored by text, not by index, and a null field leaves the box blank.
                 ' Because its list starts at 0, index and value match anyway.
                 If Not IsDBNull(.Fields("JMR_01").Value) Then ComboBox_Jamar01.Text = .Fields("JMR_01").Value
@@ -267,7 +268,7 @@ Partial Public Class Form_Test
         ComboBox_Itami02.Items.AddRange(buf6)
     End Sub
 
-    Private Sub Button_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Close.Click
         Dim Buf As MsgBoxResult
 
         ' "No" leaves the form open and changes nothing.

@@ -225,7 +225,7 @@ Partial Public Class Form_Test
             CheckBox37.Enabled = True
         End If
     End Sub
-    Private Sub ComboBox_Test04_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox_Test04_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_Test04.SelectedIndexChanged
 
         ' Nothing is reset until both ComboBox_Test01 and ComboBox_Test04 have a selection. The
         ' ComboBox_Test01 handler has the same guard in reverse.
@@ -248,7 +248,7 @@ Partial Public Class Form_Test
 
     End Sub
 
-    Private Sub ComboBox_Test01_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox_Test01_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_Test01.SelectedIndexChanged
 
         If ComboBox_Test04.SelectedIndex = -1 Then
             Exit Sub
@@ -356,7 +356,7 @@ Partial Public Class Form_Test
             ComboBox_Jamar06.Text = ""
         End Try
     End Sub
-    Private Sub TextBox_Test02_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox_Test02_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Test02.LostFocus
         ' Empty text is skipped, so TextBox2 keeps whatever month count it showed before.
         If TextBox_Test02.Text <> "" Then
             Try

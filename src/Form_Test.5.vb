@@ -6,7 +6,7 @@ Partial Public Class Form_Test
     Inherits System.Windows.Forms.Form
 
     '保存がクリックされたときの処理
-    Private Sub Button_STEP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_STEP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_STEP.Click
 
         '2008.03.02追加
         '未入力はないかチェック
@@ -358,7 +358,7 @@ Partial Public Class Form_Test
 
     End Sub
 
-    Private Sub TextBox_Test02_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox_Test02_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_Test02.KeyPress
 
         '2008.10.15追加
         If (e.KeyChar < "0"c Or e.KeyChar > "9"c) And Not e.KeyChar = vbBack And Not e.KeyChar = "/"c Then

@@ -12,25 +12,25 @@ Partial Public Class Form_Test
         ' The help page is selected after Show. Rows 1 to 7 map to indices 1 to 7.
         My.Forms.Form_Help.ComboBox1.SelectedIndex = aNo
     End Sub
-    Private Sub Row1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Row1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Row1.DoubleClick
         ShowHelp(1)
     End Sub
-    Private Sub Row2_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Row2_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Row2.DoubleClick
         ShowHelp(2)
     End Sub
-    Private Sub Row3_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Row3_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Row3.DoubleClick
         ShowHelp(3)
     End Sub
-    Private Sub Row4_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Row4_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Row4.DoubleClick
         ShowHelp(4)
     End Sub
-    Private Sub Row5_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Row5_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Row5.DoubleClick
         ShowHelp(5)
     End Sub
-    Private Sub Row6_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Row6_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Row6.DoubleClick
         ShowHelp(6)
     End Sub
-    Private Sub Row7_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Row7_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Row7.DoubleClick
         ShowHelp(7)
     End Sub
 #End Region

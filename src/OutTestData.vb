@@ -140,9 +140,9 @@ Public Class OutTestData
         ' mJamar is an Integer, so the mean of three trials is rounded to whole kilograms. For
         ' example, 20, 20 and 21 average 20.33 and print as 20.
         mJamar = (Jamar_Score(1) + Jamar_Score(2) + Jamar_Score(3)) / 3
-        mStr = mStr & My.Resources.Report_Left & mJamar & "kg" & vbCrLf
-        mJamar = (Jamar_Score(4) + Jamar_Score(5) + Jamar_Score(6)) / 3
         mStr = mStr & My.Resources.Report_Right & mJamar & "kg" & vbCrLf
+        mJamar = (Jamar_Score(4) + Jamar_Score(5) + Jamar_Score(6)) / 3
+        mStr = mStr & My.Resources.Report_Left & mJamar & "kg" & vbCrLf
         Return mStr
 
     End Function
@@ -359,8 +359,8 @@ Public Class OutTestData
         Out_Itami_STR = Format((Out_Itami(1) + Out_Itami(2)) / 2, "0.#0")
         mitami_Str = Out_Itami_STR
 
-        Out_Total(1) = Format(Out_Undo(1) + Out_Chikaku(1) + Out_Itami(1), "0.#0")
-        Out_Total(2) = Format(Out_Undo(2) + Out_Chikaku(2) + Out_Itami(1), "0.#0")
+        Out_Total(1) = Format(Out_Undo(1) + Out_Chikaku(1) + Out_Itami_Ave, "0.#0")
+        Out_Total(2) = Format(Out_Undo(2) + Out_Chikaku(2) + Out_Itami_Ave, "0.#0")
         Out_Total_STR = ""
         Select Case mTestSide
             Case ExamData.Test_Sub.ENUM_R
