@@ -1617,7 +1617,7 @@ Public Class Form_Main
             If (.Image Is Nothing = False) Then
                 PngFileName = i_n & "Torveno_test.png"
                 ' Each report replaces the previous Torveno_test.png.
-                .Image.Save(PngFileName, System.Drawing.Imaging.ImageFormat.Png)
+                .Image.Save(PngFileName.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
             End If
         End With
 

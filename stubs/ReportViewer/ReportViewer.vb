@@ -104,37 +104,6 @@ Namespace Microsoft.Reporting.WinForms
             mMode = mode
         End Sub
 
-        ''' <summary>The page's controls: a label per text box (named after it) and the image.</summary>
-        Public ReadOnly Property Page As Control.ControlCollection
-            Get
-                Return mPage.Controls
-            End Get
-        End Property
-
-        ''' <summary>As on .NET, a child control loads before the form that holds it.</summary>
-        Protected Overrides Sub OnParentChanged(e As EventArgs)
-            MyBase.OnParentChanged(e)
-            Dim f As Form = TryCast(Parent, Form)
-            If f IsNot Nothing Then RemoveHandler f.Load, AddressOf ParentLoading : AddHandler f.Load, AddressOf ParentLoading
-        End Sub
-
-        Private mLoaded As Boolean
-
-        Private Sub ParentLoading(sender As Object, e As EventArgs)
-            ' Runs from the form's Load before the form's own handlers only if added first; the
-            ' form's OnLoad override below covers the ordering.
-        End Sub
-
-        Protected Overrides Sub OnLoad(e As EventArgs)
-            If mLoaded Then Return
-            mLoaded = True
-            MyBase.OnLoad(e)
-        End Sub
-
-        Friend Sub LoadNow()
-            OnLoad(EventArgs.Empty)
-        End Sub
-
         Private Shared Function Measure(v As String) As Integer
             If String.IsNullOrEmpty(v) Then Return 0
             Dim m As Match = Regex.Match(v.Trim(), "^([\d.]+)\s*(cm|mm|in|pt)?$")
