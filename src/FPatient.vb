@@ -408,7 +408,7 @@ Public Class FPatient
 
         ' The file goes to INI_DataPath\picture\, and that folder must already exist for the save
         ' to succeed.
-        picpath = Torveno_INI.INI_DataPath & "\picture\" & DataTimeStr & ".jpg"
+        picpath = IO.Path.Combine(Torveno_INI.INI_DataPath, "picture", DataTimeStr & ".jpg")
 
         Dim sz As Size = Pic_Img.Image.Size
         Try

@@ -272,7 +272,7 @@ Partial Public Class Form_Test
                 End If
                 ' The name has second resolution, so two recordings started within the same second
                 ' get the same file name.
-                mSaveFile = mFolder & Format(Now, "yyyyMMddHHmmss") & "_01" & "." & "avi"
+                mSaveFile = (mFolder & Format(Now, "yyyyMMddHHmmss") & "_01" & "." & "avi").Replace("\"c, IO.Path.DirectorySeparatorChar)
             Else
                 ' With the camera setting off, the logger gets no file name, TestAVIFileName ends
                 ' up empty and AVIRecodeOK stays False.

@@ -82,5 +82,5 @@ CREATE TABLE [data] (
     [Itami_01] integer,
     [Itami_02] integer,
     [AVIFileName] text,
-    [AVISaveTime] real
+    [AVISaveTime] double
 );

@@ -98,8 +98,8 @@ Public Class DSUtility
         Public VideoSize As Size
     End Class
 
-    ''' <summary>The virtual cameras: name, then each pin as name, direction and formats.</summary>
-    Public Shared ReadOnly Property VirtualCameras As String() = {"FenveVik Virtual Camera"}
+    ''' <summary>The cameras plugged in: one virtual camera (a test may unplug it by clearing the list).</summary>
+    Public Shared ReadOnly VirtualCameras As New List(Of String) From {"FenveVik Virtual Camera"}
 
     ''' <summary>The encoders the virtual logger can use, in list order; an empty CLSID marks one that cannot be used.</summary>
     Public Shared ReadOnly Property VirtualEncoders As String()() = {
@@ -152,7 +152,7 @@ Public Class DSUtility
     Public Shared Function EnumFilters(category As Guid) As List(Of FILTERINFORMATION)
         Dim list As New List(Of FILTERINFORMATION)
         If category = DSConst.FilterCategoryGUID.CLSID_VideoInputDeviceCategory Then
-            For i As Integer = 0 To VirtualCameras.Length - 1
+            For i As Integer = 0 To VirtualCameras.Count - 1
                 list.Add(New FILTERINFORMATION With {.Name = VirtualCameras(i), .Index = i, .CLSID = "{860BB310-5D01-11D0-BD3B-00A0C911CE86}"})
             Next
         ElseIf category = DSConst.FilterCategoryGUID.CLSID_VideoCompressorCategory Then
@@ -173,7 +173,7 @@ Public Class DSUtility
     End Sub
 
     Public Shared Function AddFilter(graph As DSInterface.IGraphBuilder, category As Guid, name As String, index As Integer, caption As String) As DSInterface.IBaseFilter
-        If Array.IndexOf(VirtualCameras, name) < 0 Then Throw New ArgumentException("No such device: " & name)
+        If Not VirtualCameras.Contains(name) Then Throw New ArgumentException("No such device: " & name)
         Dim f As Filter = OpenCamera(name)
         DirectCast(graph, Graph).Filters.Add(f)
         Return f

@@ -25,6 +25,7 @@ Namespace Mitov.VideoLab
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
+            InputPin = New SinkPin
         End Sub
 
         Public Property FileName As String = ""

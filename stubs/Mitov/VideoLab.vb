@@ -105,7 +105,7 @@ Namespace Mitov.VideoLab
                 Return mTimer.Enabled
             End Get
             Set(value As Boolean)
-                If value AndAlso Array.IndexOf(DShowLib.DSUtility.VirtualCameras, VideoCaptureDevice.DeviceName) < 0 Then value = False
+                If value AndAlso Not DShowLib.DSUtility.VirtualCameras.Contains(VideoCaptureDevice.DeviceName) Then value = False
                 mTimer.Interval = Math.Max(1, CInt(1000 / If(FrameRate.Rate > 0, FrameRate.Rate, 30)))
                 mTimer.Enabled = value
             End Set
@@ -159,13 +159,6 @@ Namespace Mitov.VideoLab
             End Set
         End Property
 
-        ''' <summary>The frame on show, or Nothing before any arrives.</summary>
-        Public ReadOnly Property Frame As Bitmap
-            Get
-                Return mFrame
-            End Get
-        End Property
-
         Private Sub ShowFrame(frame As Bitmap)
             Dim old As Bitmap = mFrame
             mFrame = New Bitmap(frame)
@@ -199,6 +192,7 @@ Namespace Mitov.VideoLab
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
+            InputPin = New SinkPin
         End Sub
 
         Public Property OutputPin As New SourcePin
@@ -232,6 +226,7 @@ Namespace Mitov.VideoLab
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
+            InputPin = New SinkPin
         End Sub
 
         Public Property OutputPin As New SourcePin
@@ -258,6 +253,7 @@ Namespace Mitov.VideoLab
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
+            InputPin = New SinkPin
         End Sub
 
         Public Property BackgroundColor As Color
