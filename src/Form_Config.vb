@@ -188,6 +188,8 @@ Public Class Form_Config
         SaveIniFile()  'INIファイルを更新
 
         If lres Then
+            ' Restarting closes this window with the MDI parent, which FormClosing allows only now.
+            mCloseOK = True
             Application.Restart()
         Else
             Me.Close()
