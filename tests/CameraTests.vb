@@ -4,12 +4,6 @@ Imports Mitov.VideoLab
 Public Class CameraTests
     Private Const Camera As String = "FenveVik Virtual Camera"
 
-    Private Shared Function Child(Of T As Form)(main As Form_Main, button As Button) As T
-        button.PerformClick()
-        UI.Pump(50)
-        Return main.MdiParent.MdiChildren.OfType(Of T)().Single()
-    End Function
-
     Private Shared Function Items(box As ComboBox) As String()
         Return box.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
     End Function
@@ -19,7 +13,7 @@ Public Class CameraTests
         Using root As New DataRoot()
             Dim main As Form_Main = UI.Start()
             Dim fc As Form_Config = Nothing
-            Assert.Equal({FenveVik.My.Resources.Config_Message4}, UI.Answering(Sub() fc = Child(Of Form_Config)(main, main.Btn_Config)))
+            Assert.Equal({FenveVik.My.Resources.Config_Message4}, UI.Answering(Sub() fc = UI.Open(Of Form_Config)(main, main.Btn_Config)))
             Assert.Empty(fc.ComboBox_Camera1.Items)
 
             fc.CheckBox_Camera1.Checked = True
@@ -52,7 +46,7 @@ Public Class CameraTests
         Using root As New DataRoot()
             Dim main As Form_Main = UI.Start()
             Dim fc As Form_Config = Nothing
-            UI.Answering(Sub() fc = Child(Of Form_Config)(main, main.Btn_Config))
+            UI.Answering(Sub() fc = UI.Open(Of Form_Config)(main, main.Btn_Config))
             DShowLib.DSUtility.VirtualCameras.Clear()
             Try
                 Assert.Equal({FenveVik.My.Resources.Config_Message3}, UI.Answering(Sub() fc.CheckBox_Camera1.Checked = True))
@@ -70,7 +64,7 @@ Public Class CameraTests
             root.Setting("DeviceStr", Camera)
             root.AddPatient("P-001", "Sato", #2026-01-10#)
             Dim main As Form_Main = UI.Start()
-            Dim fp As FPatient = Child(Of FPatient)(main, main.Button_EditPatient)
+            Dim fp As FPatient = UI.Open(Of FPatient)(main, main.Button_EditPatient)
             Assert.Equal({FenveVik.My.Resources.No_Camera_Message}, UI.Answering(Sub() fp.Button1.PerformClick()))
 
             Torveno_INI.INI_Camera = True
@@ -99,7 +93,7 @@ Public Class CameraTests
             root.Setting("DeviceStr", Camera)
             root.AddPatient("P-001", "Sato", #2026-01-10#)
             Dim main As Form_Main = UI.Start()
-            Dim ft As Form_Test = Child(Of Form_Test)(main, main.Button_DataNew)
+            Dim ft As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataNew)
             ft.ComboBox_Test01.SelectedIndex = 0
             ft.ComboBox_Test04.SelectedIndex = 0
 
@@ -131,7 +125,7 @@ Public Class CameraTests
             Dim row As Object() = root.Rows("SELECT AVIFileName, AVISaveTime FROM data").Single()
             Assert.Equal(ft.TestAVIFileName, CStr(row(0)))
             Assert.Equal(ft.SaveTime, CDbl(row(1)))
-            Dim again As Form_Test = Child(Of Form_Test)(main, main.Button_DataReNew)
+            Dim again As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataReNew)
             Assert.True(again.Button3.Visible)
         End Using
     End Sub

@@ -1,17 +1,11 @@
 ''' <summary>Patients: register, edit, delete, picture and select, through Form_Main and FPatient.</summary>
 Public Class PatientTests
-    Private Shared Function OpenPatientForm(main As Form_Main, button As Button) As FPatient
-        button.PerformClick()
-        UI.Pump(50)
-        Return main.MdiParent.MdiChildren.OfType(Of FPatient)().Single()
-    End Function
-
     <Fact>
     Public Sub Register_AddsThePatientAndSelectsItInTheList()
         Using root As New DataRoot()
             root.AddPatient("P-001", "Sato", #2025-05-01#)
             Dim main As Form_Main = UI.Start()
-            Dim fp As FPatient = OpenPatientForm(main, main.Button_NewPatient)
+            Dim fp As FPatient = UI.Open(Of FPatient)(main, main.Button_NewPatient)
             fp.TextBox1.Text = "P-100"
             fp.TextBox2.Text = "Tanaka Taro"
             fp.ComboBox_Gender.SelectedIndex = 0
@@ -35,7 +29,7 @@ Public Class PatientTests
     Public Sub Register_WithoutIdOrValidDate_ShowsTheMessagesAndSavesNothing()
         Using root As New DataRoot()
             Dim main As Form_Main = UI.Start()
-            Dim fp As FPatient = OpenPatientForm(main, main.Button_NewPatient)
+            Dim fp As FPatient = UI.Open(Of FPatient)(main, main.Button_NewPatient)
             fp.TextBox5.Text = "2026/03/01"
             Assert.Equal({FenveVik.My.Resources.patient_Message2}, UI.Answering(Sub() fp.Button_STEP.PerformClick()))
             fp.TextBox1.Text = "P-100"
@@ -56,7 +50,7 @@ Public Class PatientTests
             root.AddTest("G-P-001", "T1", "2026/04/10", 3)
             root.AddTest("G-P-001", "T2", "2026/07/10", 6)
             Dim main As Form_Main = UI.Start()
-            Dim fp As FPatient = OpenPatientForm(main, main.Button_EditPatient)
+            Dim fp As FPatient = UI.Open(Of FPatient)(main, main.Button_EditPatient)
             Assert.Equal({"G-P-001", "P-001", "Sato"}, {fp.TextBox0.Text, fp.TextBox1.Text, fp.TextBox2.Text})
             Assert.Equal(#2026-01-10#, CDate(fp.TextBox5.Text))
             fp.TextBox2.Text = "Sato Jiro"
@@ -121,7 +115,7 @@ Public Class PatientTests
             Assert.Equal(New Size(33, 33), main.Patient_Pic.Image.Size)
 
             main.PatientView.Items(1).Selected = True
-            Dim fp As FPatient = OpenPatientForm(main, main.Button_EditPatient)
+            Dim fp As FPatient = UI.Open(Of FPatient)(main, main.Button_EditPatient)
             UI.ChoosingFile(fp.OpenFileDialog, photo, Sub() fp.Button_NewPatient.PerformClick())
             Assert.Equal(photo, fp.TextBox7.Text)
             Assert.Equal(New Size(40, 30), fp.Patient_Pic.Image.Size)

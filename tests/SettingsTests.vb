@@ -2,11 +2,7 @@
 Public Class SettingsTests
     Private Shared Function OpenSettings(main As Form_Main) As Form_Config
         Dim fc As Form_Config = Nothing
-        UI.Answering(Sub()
-                         main.Btn_Config.PerformClick()
-                         UI.Pump(50)
-                         fc = main.MdiParent.MdiChildren.OfType(Of Form_Config)().Single()
-                     End Sub)
+        UI.Answering(Sub() fc = UI.Open(Of Form_Config)(main, main.Btn_Config))
         Return fc
     End Function
 
@@ -89,9 +85,7 @@ Public Class SettingsTests
         Using root As New DataRoot()
             root.AddPatient("P-001", "Sato", #2026-01-10#)
             Dim main As Form_Main = UI.Start()
-            main.Button_DataNew.PerformClick()
-            UI.Pump(50)
-            Dim ft As Form_Test = main.MdiParent.MdiChildren.OfType(Of Form_Test)().Single()
+            Dim ft As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataNew)
 
             UI.Raise(ft.Row6, "OnDoubleClick")
 

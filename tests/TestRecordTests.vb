@@ -1,11 +1,5 @@
 ''' <summary>Test records: enter, re-enter, delete, graph and CSV export through Form_Test and Form_Main.</summary>
 Public Class TestRecordTests
-    Private Shared Function OpenTestForm(main As Form_Main, button As Button) As Form_Test
-        button.PerformClick()
-        UI.Pump(50)
-        Return main.MdiParent.MdiChildren.OfType(Of Form_Test)().Single()
-    End Function
-
     Private Shared Function Columns(main As Form_Main, row As Integer) As String()
         Return UI.Cells(main.ResultView.Items(row)).Skip(4).Take(4).ToArray()
     End Function
@@ -15,7 +9,7 @@ Public Class TestRecordTests
         Using root As New DataRoot()
             root.AddPatient("P-001", "Sato", #2026-01-10#)
             Dim main As Form_Main = UI.Start()
-            Dim ft As Form_Test = OpenTestForm(main, main.Button_DataNew)
+            Dim ft As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataNew)
             Assert.False(ft.ComboBox_Semes01.Enabled)
 
             ft.ComboBox_Test01.SelectedIndex = 0
@@ -64,7 +58,7 @@ Public Class TestRecordTests
             Assert.Empty(main.MdiParent.MdiChildren.OfType(Of Form_Test)())
 
             CurrentPatient.Ope_Date = #2026-01-10#
-            Dim ft As Form_Test = OpenTestForm(main, main.Button_DataNew)
+            Dim ft As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataNew)
             Assert.Equal({FenveVik.My.Resources.test_Message5}, UI.Answering(Sub() ft.Button_STEP.PerformClick()))
             ft.ComboBox_Test01.SelectedIndex = 1
             ft.ComboBox_Test04.SelectedIndex = 2
@@ -84,7 +78,7 @@ Public Class TestRecordTests
         Using root As New DataRoot()
             root.AddPatient("P-001", "Sato", #2026-01-10#)
             Dim main As Form_Main = UI.Start()
-            Dim ft As Form_Test = OpenTestForm(main, main.Button_DataNew)
+            Dim ft As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataNew)
             ft.ComboBox_Test01.SelectedIndex = 0
             ft.ComboBox_Test04.SelectedIndex = 0
 
@@ -101,7 +95,7 @@ Public Class TestRecordTests
             root.AddPatient("P-001", "Sato", #2026-01-10#)
             root.AddTest("G-P-001", "T1", "2026/04/10", 3, hand:=1, side:=1, changes:="SMS_04 = 1, MMT_02 = 1, MMT_03 = 2, MMT_04 = 3, STI_20 = 1, JMR_06 = '25'")
             Dim main As Form_Main = UI.Start()
-            Dim ft As Form_Test = OpenTestForm(main, main.Button_DataReNew)
+            Dim ft As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataReNew)
             Assert.Equal({1, 1, 1, 1, 2, 3}, {ft.ComboBox_Test01.SelectedIndex, ft.ComboBox_Test04.SelectedIndex, ft.ComboBox_Semes04.SelectedIndex,
                                                ft.ComboBox_MMT02.SelectedIndex, ft.ComboBox_MMT03.SelectedIndex, ft.ComboBox_MMT04.SelectedIndex})
             Assert.True(ft.CheckBox20.Checked)

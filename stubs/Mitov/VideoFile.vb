@@ -13,9 +13,8 @@ Namespace Mitov.VideoLab
 
     ''' <summary>Writes the frames it receives to FileName while enabled.</summary>
     Public Class DSVideoLogger
-        Inherits VideoComponent
+        Inherits FrameSink
 
-        Private mInput As SinkPin
         Private mEnabled As Boolean
         Private mFile As BinaryWriter
         Private mIndex As New List(Of Integer())
@@ -25,7 +24,6 @@ Namespace Mitov.VideoLab
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
-            InputPin = New SinkPin
         End Sub
 
         Public Property FileName As String = ""
@@ -35,15 +33,6 @@ Namespace Mitov.VideoLab
         Public Property Graph As AudioLab.DSGraph
         Public Property TextInputPin As SinkPin
         Public Property VideoCompression As New DSVideoCompression
-
-        Public Property InputPin As SinkPin
-            Get
-                Return mInput
-            End Get
-            Set(value As SinkPin)
-                mInput = Receiving(value, AddressOf Write)
-            End Set
-        End Property
 
         Public Overrides Property Enabled As Boolean
             Get
@@ -72,7 +61,7 @@ Namespace Mitov.VideoLab
             mFile.Write(size)
         End Sub
 
-        Private Sub Write(frame As Bitmap)
+        Protected Overrides Sub Receive(frame As Bitmap)
             If Not mEnabled OrElse String.IsNullOrEmpty(FileName) Then Return
             If mFile Is Nothing Then Start(frame)
             Dim data As Byte()

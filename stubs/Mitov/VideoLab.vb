@@ -64,11 +64,30 @@ Namespace Mitov.VideoLab
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        ''' <summary>Makes a pin hand the frames that reach it to this component.</summary>
-        Protected Function Receiving(Of T As Pin)(pin As T, receiver As Action(Of Bitmap)) As T
-            If pin IsNot Nothing Then pin.Receiver = receiver
-            Return pin
-        End Function
+    End Class
+
+    ''' <summary>A component that takes frames at its input pin and hands each to Receive.</summary>
+    Public MustInherit Class FrameSink
+        Inherits VideoComponent
+
+        Private mInput As SinkPin
+
+        Public Sub New(container As IContainer)
+            MyBase.New(container)
+            InputPin = New SinkPin
+        End Sub
+
+        Public Property InputPin As SinkPin
+            Get
+                Return mInput
+            End Get
+            Set(value As SinkPin)
+                mInput = value
+                If value IsNot Nothing Then value.Receiver = AddressOf Receive
+            End Set
+        End Property
+
+        Protected MustOverride Sub Receive(frame As Bitmap)
     End Class
 
     Public Class DSCapture
@@ -185,30 +204,21 @@ Namespace Mitov.VideoLab
 
     ''' <summary>Keeps the latest frame and passes it on when TakeSnapshot is called.</summary>
     Public Class Snapshot
-        Inherits VideoComponent
+        Inherits FrameSink
 
         Private mLast As Bitmap
-        Private mInput As SinkPin
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
-            InputPin = New SinkPin
         End Sub
 
         Public Property OutputPin As New SourcePin
         Public Property SnapshotPin As SinkPin
 
-        Public Property InputPin As SinkPin
-            Get
-                Return mInput
-            End Get
-            Set(value As SinkPin)
-                mInput = Receiving(value, Sub(f)
-                                              If mLast IsNot Nothing Then mLast.Dispose()
-                                              mLast = New Bitmap(f)
-                                          End Sub)
-            End Set
-        End Property
+        Protected Overrides Sub Receive(frame As Bitmap)
+            If mLast IsNot Nothing Then mLast.Dispose()
+            mLast = New Bitmap(frame)
+        End Sub
 
         Public Function TakeSnapshot() As Boolean
             If mLast Is Nothing OrElse Not Enabled Then Return False
@@ -219,41 +229,29 @@ Namespace Mitov.VideoLab
 
     ''' <summary>Raises ProcessData for each frame, then passes the frame on.</summary>
     Public Class GenericFilter
-        Inherits VideoComponent
+        Inherits FrameSink
 
-        Private mInput As SinkPin
         Public Event ProcessData(Sender As Object, Args As ProcessVideoNotifyArgs)
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
-            InputPin = New SinkPin
         End Sub
 
         Public Property OutputPin As New SourcePin
 
-        Public Property InputPin As SinkPin
-            Get
-                Return mInput
-            End Get
-            Set(value As SinkPin)
-                mInput = Receiving(value, Sub(f)
-                                              If Not Enabled Then Return
-                                              RaiseEvent ProcessData(Me, New ProcessVideoNotifyArgs(New VideoBuffer(f)))
-                                              OutputPin.Send(f)
-                                          End Sub)
-            End Set
-        End Property
+        Protected Overrides Sub Receive(frame As Bitmap)
+            If Not Enabled Then Return
+            RaiseEvent ProcessData(Me, New ProcessVideoNotifyArgs(New VideoBuffer(frame)))
+            OutputPin.Send(frame)
+        End Sub
     End Class
 
     ''' <summary>Resizes each frame to Width x Height while enabled.</summary>
     Public Class Resize
-        Inherits VideoComponent
-
-        Private mInput As SinkPin
+        Inherits FrameSink
 
         Public Sub New(container As IContainer)
             MyBase.New(container)
-            InputPin = New SinkPin
         End Sub
 
         Public Property BackgroundColor As Color
@@ -263,21 +261,14 @@ Namespace Mitov.VideoLab
         Public Property OutputRegion As OutputRegion
         Public Property WorkArea As OptionalRectRegion
 
-        Public Property InputPin As SinkPin
-            Get
-                Return mInput
-            End Get
-            Set(value As SinkPin)
-                mInput = Receiving(value, Sub(f)
-                                              If Not Enabled OrElse Width = 0 OrElse Height = 0 Then
-                                                  OutputPin.Send(f)
-                                                  Return
-                                              End If
-                                              Using sized As New Bitmap(f, CInt(Width), CInt(Height))
-                                                  OutputPin.Send(sized)
-                                              End Using
-                                          End Sub)
-            End Set
-        End Property
+        Protected Overrides Sub Receive(frame As Bitmap)
+            If Not Enabled OrElse Width = 0 OrElse Height = 0 Then
+                OutputPin.Send(frame)
+                Return
+            End If
+            Using sized As New Bitmap(frame, CInt(Width), CInt(Height))
+                OutputPin.Send(sized)
+            End Using
+        End Sub
     End Class
 End Namespace
