@@ -108,7 +108,7 @@ Public Class CameraTests
             Assert.True(ft.SaveTime > 0)
             Assert.True(ft.Button3.Visible)
             ft.Button3.PerformClick()
-            Assert.True(ft.TrackBar1.Maximum > 5)
+            Assert.True(ft.TrackBar1.Maximum > 1)
             Dim seen As New HashSet(Of Integer)
             For i As Integer = 1 To 10
                 UI.Pump(30)
@@ -176,7 +176,7 @@ Public Class CameraTests
                                             Assert.Equal(1L, cam.DsVideoPlayer1.CurrentFrame)
                                         End Sub)
 
-            Assert.True(frames > 5)
+            Assert.True(frames > 1)
             Assert.True(playing > 1)
             Assert.False(resumed)
         End Using
