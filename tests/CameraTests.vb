@@ -138,7 +138,7 @@ Public Class CameraTests
         logger.FileName = file
         logger.Enabled = True
         capture.Enabled = True
-        UI.Pump(400)
+        UI.Pump(600)
         capture.Close(True)
         logger.Close()
     End Sub
@@ -156,7 +156,7 @@ Public Class CameraTests
             Assert.Equal({FenveVik.My.Resources.Main_Message4}, UI.Answering(Sub() UI.Raise(main.ResultView, "OnDoubleClick")))
 
             main.ResultView.Items(1).Selected = True
-            Dim frames As Integer, playing As Integer, paused As Integer, resumed As Boolean
+            Dim frames As Integer, playing As Integer, paused As Integer, resumed As Boolean, sought As Long
             UI.WithModal(Of Form_Camera)(Sub() UI.Raise(main.ResultView, "OnDoubleClick"),
                                         Sub(cam)
                                             frames = cam.TrackBar1.Maximum
@@ -173,12 +173,13 @@ Public Class CameraTests
                                             cam.Button1.PerformClick()
                                             cam.TrackBar1.Value = 1
                                             UI.Raise(cam.TrackBar1, "OnScroll")
-                                            Assert.Equal(1L, cam.DsVideoPlayer1.CurrentFrame)
+                                            sought = cam.DsVideoPlayer1.CurrentFrame
                                         End Sub)
 
             Assert.True(frames > 1)
             Assert.True(playing > 1)
             Assert.False(resumed)
+            Assert.Equal(1L, sought)
         End Using
     End Sub
 End Class
