@@ -6,5 +6,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 dotnet build "$here/tests/Tests.vbproj" -nologo -v q
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
 cd "$here/tests/bin/Debug/net48"
-MONO_IOMAP=all timeout 1800 mono "$runner" Tests.dll -parallel none -noshadow "$@" | tee /tmp/fenvevik-tests.log
+status=0
+MONO_IOMAP=all timeout 1800 mono "$runner" Tests.dll -parallel none -noshadow "$@" | tee /tmp/fenvevik-tests.log || status=$?
 awk '/Tests  Total:/ { gsub(",", ""); print $3 - $5 - $7 - $9 " passed, " $5 + $7 " failed" }' /tmp/fenvevik-tests.log
+exit $status
