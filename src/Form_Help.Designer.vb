@@ -21,7 +21,6 @@ Partial Class Form_Help
     Private Sub InitializeComponent()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.Button_Close = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'ComboBox1
@@ -43,20 +42,12 @@ Partial Class Form_Help
         Me.TextBox1.Size = New System.Drawing.Size(560, 300)
         Me.TextBox1.TabIndex = 1
         '
-        'Button_Close
-        '
-        Me.Button_Close.Location = New System.Drawing.Point(472, 356)
-        Me.Button_Close.Name = "Button_Close"
-        Me.Button_Close.Size = New System.Drawing.Size(100, 30)
-        Me.Button_Close.TabIndex = 2
-        '
         'Form_Help
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(584, 398)
-        Me.Controls.Add(Me.Button_Close)
+        Me.ClientSize = New System.Drawing.Size(584, 356)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.ComboBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -69,5 +60,4 @@ Partial Class Form_Help
     End Sub
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents Button_Close As System.Windows.Forms.Button
 End Class

@@ -7,7 +7,6 @@ Public Class Form_Help
 
     Private Sub Form_Help_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Resources.ResourceManager.GetString("Help_Title")
-        Me.Button_Close.Text = My.Resources.FPatient_Button5
 
         ComboBox1.Items.Clear()
         ComboBox1.Items.Add(My.Resources.ResourceManager.GetString("Help_General"))
@@ -21,13 +20,6 @@ Public Class Form_Help
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        If ComboBox1.SelectedIndex < 0 Then
-            Exit Sub
-        End If
         TextBox1.Text = My.Resources.ResourceManager.GetString("Help_Page" & ComboBox1.SelectedIndex)
-    End Sub
-
-    Private Sub Button_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Close.Click
-        Me.Close()
     End Sub
 End Class
