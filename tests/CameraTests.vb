@@ -109,12 +109,7 @@ Public Class CameraTests
             Assert.True(ft.Button3.Visible)
             ft.Button3.PerformClick()
             Assert.True(ft.TrackBar1.Maximum > 1)
-            Dim seen As New HashSet(Of Integer)
-            For i As Integer = 1 To 10
-                UI.Pump(30)
-                seen.Add(ft.TrackBar1.Value)
-            Next
-            Assert.True(seen.Count > 1)
+            Assert.True(UI.PositionsShown(ft.TrackBar1) > 1)
             ft.TrackBar1.Value = 3
             UI.Raise(ft.TrackBar1, "OnScroll")
             Assert.Equal(3L, ft.DsVideoPlayer1.CurrentFrame)
@@ -160,12 +155,7 @@ Public Class CameraTests
             UI.WithModal(Of Form_Camera)(Sub() UI.Raise(main.ResultView, "OnDoubleClick"),
                                         Sub(cam)
                                             frames = cam.TrackBar1.Maximum
-                                            Dim seen As New HashSet(Of Integer)
-                                            For i As Integer = 1 To 10
-                                                UI.Pump(30)
-                                                seen.Add(cam.TrackBar1.Value)
-                                            Next
-                                            playing = seen.Count
+                                            playing = UI.PositionsShown(cam.TrackBar1)
                                             cam.Button1.PerformClick()
                                             paused = cam.TrackBar1.Value
                                             UI.Pump(200)

@@ -5,8 +5,6 @@
 ' case-insensitive, a value is stored as its column's declared type, pending edits are saved by
 ' Update or when the cursor moves off the row, and Delete removes the current row at once.
 Imports System.Collections.Generic
-Imports System.Data
-Imports System.Globalization
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 

@@ -32,6 +32,7 @@ Namespace Microsoft.Reporting.WinForms
     Public Class LocalReport
         Private mResource As String
         Private mAssembly As Assembly
+        Private mDefinition As XDocument
         Friend Values As New Dictionary(Of String, String)
 
         Public Property EnableExternalImages As Boolean
@@ -45,15 +46,19 @@ Namespace Microsoft.Reporting.WinForms
             Set(value As String)
                 mAssembly = Assembly.GetCallingAssembly()
                 mResource = value
+                mDefinition = Nothing
                 Values.Clear()
             End Set
         End Property
 
         Friend Function Definition() As XDocument
-            Using s As Stream = mAssembly.GetManifestResourceStream(mResource)
-                If s Is Nothing Then Throw New InvalidOperationException("The report definition '" & mResource & "' has not been specified.")
-                Return XDocument.Load(s)
-            End Using
+            If mDefinition Is Nothing Then
+                Using s As Stream = mAssembly.GetManifestResourceStream(mResource)
+                    If s Is Nothing Then Throw New InvalidOperationException("The report definition '" & mResource & "' has not been specified.")
+                    mDefinition = XDocument.Load(s)
+                End Using
+            End If
+            Return mDefinition
         End Function
 
         Friend Shared Function Elements(doc As XDocument, name As String) As IEnumerable(Of XElement)
@@ -93,15 +98,14 @@ Namespace Microsoft.Reporting.WinForms
         Inherits UserControl
 
         Public ReadOnly Property LocalReport As New LocalReport
-        Private mMode As DisplayMode
         Private ReadOnly mPage As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True, .BackColor = Color.White}
 
         Public Sub New()
             Controls.Add(mPage)
         End Sub
 
+        ''' <summary>The page is always shown as it is laid out, so the mode changes nothing here.</summary>
         Public Sub SetDisplayMode(mode As DisplayMode)
-            mMode = mode
         End Sub
 
         Private Shared Function Measure(v As String) As Integer
@@ -118,22 +122,24 @@ Namespace Microsoft.Reporting.WinForms
             Return CInt(n)
         End Function
 
+        ''' <summary>Where a report item stands on the page, from its Left, Top, Width and Height.</summary>
+        Private Shared Function Place(item As XElement) As Rectangle
+            Return New Rectangle(Measure(LocalReport.Child(item, "Left")), Measure(LocalReport.Child(item, "Top")),
+                                 Math.Max(Measure(LocalReport.Child(item, "Width")), 10), Math.Max(Measure(LocalReport.Child(item, "Height")), 10))
+        End Function
+
         Public Sub RefreshReport()
             mPage.Controls.Clear()
             If String.IsNullOrEmpty(LocalReport.ReportEmbeddedResource) Then Return
             Dim doc As XDocument = LocalReport.Definition()
             For Each tb As XElement In LocalReport.Elements(doc, "Textbox")
                 Dim expr As String = tb.Descendants().Where(Function(x) x.Name.LocalName = "Value").Select(Function(x) x.Value).FirstOrDefault()
-                Dim l As New Label With {.Name = tb.Attribute("Name").Value, .Text = LocalReport.Evaluate(expr), .AutoSize = False,
-                                         .Location = New Point(Measure(LocalReport.Child(tb, "Left")), Measure(LocalReport.Child(tb, "Top"))),
-                                         .Size = New Size(Math.Max(Measure(LocalReport.Child(tb, "Width")), 10), Math.Max(Measure(LocalReport.Child(tb, "Height")), 10))}
+                Dim l As New Label With {.Name = tb.Attribute("Name").Value, .Text = LocalReport.Evaluate(expr), .AutoSize = False, .Bounds = Place(tb)}
                 mPage.Controls.Add(l)
             Next
             For Each img As XElement In LocalReport.Elements(doc, "Image")
                 If LocalReport.Child(img, "Source") <> "External" OrElse Not LocalReport.EnableExternalImages Then Continue For
-                Dim pb As New PictureBox With {.Name = img.Attribute("Name").Value, .SizeMode = PictureBoxSizeMode.Zoom,
-                                               .Location = New Point(Measure(LocalReport.Child(img, "Left")), Measure(LocalReport.Child(img, "Top"))),
-                                               .Size = New Size(Math.Max(Measure(LocalReport.Child(img, "Width")), 10), Math.Max(Measure(LocalReport.Child(img, "Height")), 10))}
+                Dim pb As New PictureBox With {.Name = img.Attribute("Name").Value, .SizeMode = PictureBoxSizeMode.Zoom, .Bounds = Place(img)}
                 Dim path As String = LocalReport.Evaluate(LocalReport.Child(img, "Value"))
                 If path.StartsWith("file:///", StringComparison.OrdinalIgnoreCase) Then path = path.Substring(8)
                 path = path.Replace("\"c, IO.Path.DirectorySeparatorChar)
