@@ -91,6 +91,7 @@ Public Class SettingsTests
 
             Dim help As Form_Help = Application.OpenForms.OfType(Of Form_Help)().Single()
             Assert.Equal(8, help.ComboBox1.Items.Count)
+            Assert.Equal("痛み 不快感", help.ComboBox1.Items(7))
             Assert.Equal(6, help.ComboBox1.SelectedIndex)
             Assert.Equal(FenveVik.My.Resources.ResourceManager.GetString("Help_Page6"), help.TextBox1.Text)
             Assert.Contains("Jamar", help.TextBox1.Text)
