@@ -66,8 +66,8 @@ Public Class Capture1
 
     ' ビデオデバイスリストを取得
     Public Function GetDeviceList() As Integer
-        ' The old graph is released only after a filter was added; a new graph is always created.
-        If gGrpInfo.Filter Is Nothing Then
+        ' The old graph, if any, is released before a new graph is created.
+        If gGrpInfo.Graph Is Nothing Then
         Else
             DSUtility.ReleaseInstance(gGrpInfo.Graph)
         End If
@@ -162,18 +162,18 @@ Public Class Capture1
     End Function
 
     Public Sub ClearFilter()
-        If Not Grpinfo_Check1.Filter Is Nothing Then
-            Grpinfo_Check1.Graph.RemoveFilter(gGrpInfo.Filter)
+        If Not gGrpInfo.Filter Is Nothing Then
+            gGrpInfo.Graph.RemoveFilter(gGrpInfo.Filter)
         End If
 
-        Grpinfo_Check1.Filter = Nothing
+        gGrpInfo.Filter = Nothing
 
         ClearPin()
         mPinList.Clear()
     End Sub
 
     Public Sub ClearPin()
-        Grpinfo_Check1.Pin = Nothing
+        gGrpInfo.Pin = Nothing
 
         mFmtList.Clear()
     End Sub

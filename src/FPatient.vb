@@ -116,79 +116,88 @@ Public Class FPatient
         '追加or更新の切替ボタン
         Dim T_now As Date
         T_now = Now
-        If Patient_New_Or_Edit = "N" Then
+        Try
+            If Patient_New_Or_Edit = "N" Then
 
-            '追加ボタン
-            '必須項目チェック
-            If Me.CheckField() = True Then
+                '追加ボタン
+                '必須項目チェック
+                If Me.CheckField() = True Then
 
-                'データベースの更新
-                RsPatient2.Open("[Patient]", DB_Torveno, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                RsPatient2.AddNew()
-                ' The new row's key is the save time. Edit mode later finds the row by comparing
-                ' [GlobalID] to CurrentPatient.GlobalID as text, so the stored form of this value
-                ' is what later lookups match.
-                RsPatient2.Fields("GlobalID").Value = T_now
-                RsPatient2.Fields("PatientID").Value = TextBox1.Text
-                RsPatient2.Fields("PatientName").Value = TextBox2.Text
-                ' The stored codes are combo indexes, and Load turns them back with CInt into
-                ' SelectedIndex. Reordering the items in SetText_Combo changes what existing rows
-                ' mean. An unselected combo stores -1.
-                RsPatient2.Fields("Gender").Value = ComboBox_Gender.SelectedIndex
-                RsPatient2.Fields("Dominant").Value = ComboBox_Dominant.SelectedIndex
-                RsPatient2.Fields("Involved").Value = ComboBox_Involved.SelectedIndex
-                RsPatient2.Fields("Disease").Value = Me.TextBox3.Text
-                RsPatient2.Fields("Diagnosis").Value = Me.TextBox4.Text
-                If TextBox5.Text = "" Then
-                    RsPatient2.Fields("Operation_Date").Value = EmptyDate
+                    'データベースの更新
+                    RsPatient2.Open("[Patient]", DB_Torveno, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    RsPatient2.AddNew()
+                    ' The new row's key is the save time. Edit mode later finds the row by comparing
+                    ' [GlobalID] to CurrentPatient.GlobalID as text, so the stored form of this value
+                    ' is what later lookups match.
+                    RsPatient2.Fields("GlobalID").Value = T_now
+                    RsPatient2.Fields("PatientID").Value = TextBox1.Text
+                    RsPatient2.Fields("PatientName").Value = TextBox2.Text
+                    ' The stored codes are combo indexes, and Load turns them back with CInt into
+                    ' SelectedIndex. Reordering the items in SetText_Combo changes what existing rows
+                    ' mean. An unselected combo stores -1.
+                    RsPatient2.Fields("Gender").Value = ComboBox_Gender.SelectedIndex
+                    RsPatient2.Fields("Dominant").Value = ComboBox_Dominant.SelectedIndex
+                    RsPatient2.Fields("Involved").Value = ComboBox_Involved.SelectedIndex
+                    RsPatient2.Fields("Disease").Value = Me.TextBox3.Text
+                    RsPatient2.Fields("Diagnosis").Value = Me.TextBox4.Text
+                    If TextBox5.Text = "" Then
+                        RsPatient2.Fields("Operation_Date").Value = EmptyDate
+                    Else
+                        RsPatient2.Fields("Operation_Date").Value = Me.TextBox5.Text
+                    End If
+                    RsPatient2.Fields("memo").Value = Me.TextBox6.Text
+                    RsPatient2.Fields("Picture").Value = Me.TextBox7.Text
+                    RsPatient2.Update()
+                    RsPatient2.Close()
+
+                    MsgBox((My.Resources.patient_Message1), MsgBoxStyle.Information)
+                    NewPatientResistered = True
+                    Pat_Updated = True
+
+                    Me.Close()
                 Else
-                    RsPatient2.Fields("Operation_Date").Value = Me.TextBox5.Text
+                    MsgBox((My.Resources.patient_Message2), MsgBoxStyle.Critical)
                 End If
-                RsPatient2.Fields("memo").Value = Me.TextBox6.Text
-                RsPatient2.Fields("Picture").Value = Me.TextBox7.Text
-                RsPatient2.Update()
-                RsPatient2.Close()
-
-                MsgBox((My.Resources.patient_Message1), MsgBoxStyle.Information)
-                NewPatientResistered = True
-                Pat_Updated = True
-
-                Me.Close()
             Else
-                MsgBox((My.Resources.patient_Message2), MsgBoxStyle.Critical)
-            End If
-        Else
-            '更新の時  OK
-            '必須項目チェック
-            If Me.CheckField() = True Then
-                'データベースの更新
-                RsPatient2.Open("[Patient] where [globaliD]='" & Replace(CurrentPatient.GlobalID, "'", "''") & "'", DB_Torveno, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                RsPatient2.Fields("PatientID").Value = TextBox1.Text
-                RsPatient2.Fields("PatientName").Value = TextBox2.Text
-                RsPatient2.Fields("Gender").Value = ComboBox_Gender.SelectedIndex
-                RsPatient2.Fields("Dominant").Value = ComboBox_Dominant.SelectedIndex
-                RsPatient2.Fields("Involved").Value = ComboBox_Involved.SelectedIndex
-                RsPatient2.Fields("Disease").Value = Me.TextBox3.Text
-                RsPatient2.Fields("Diagnosis").Value = Me.TextBox4.Text
-                If TextBox5.Text = "" Then
-                    RsPatient2.Fields("Operation_Date").Value = EmptyDate
+                '更新の時  OK
+                '必須項目チェック
+                If Me.CheckField() = True Then
+                    'データベースの更新
+                    RsPatient2.Open("[Patient] where [globaliD]='" & Replace(CurrentPatient.GlobalID, "'", "''") & "'", DB_Torveno, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    RsPatient2.Fields("PatientID").Value = TextBox1.Text
+                    RsPatient2.Fields("PatientName").Value = TextBox2.Text
+                    RsPatient2.Fields("Gender").Value = ComboBox_Gender.SelectedIndex
+                    RsPatient2.Fields("Dominant").Value = ComboBox_Dominant.SelectedIndex
+                    RsPatient2.Fields("Involved").Value = ComboBox_Involved.SelectedIndex
+                    RsPatient2.Fields("Disease").Value = Me.TextBox3.Text
+                    RsPatient2.Fields("Diagnosis").Value = Me.TextBox4.Text
+                    If TextBox5.Text = "" Then
+                        RsPatient2.Fields("Operation_Date").Value = EmptyDate
+                    Else
+                        RsPatient2.Fields("Operation_Date").Value = Me.TextBox5.Text
+                    End If
+                    RsPatient2.Fields("memo").Value = Me.TextBox6.Text
+                    RsPatient2.Fields("Picture").Value = Me.TextBox7.Text
+                    RsPatient2.Update()
+                    RsPatient2.Close()
+
+                    MsgBox((My.Resources.patient_Message1), MsgBoxStyle.Information)
+                    NewPatientResistered = False
+                    Pat_Updated = True
+
+                    Me.Close()
                 Else
-                    RsPatient2.Fields("Operation_Date").Value = Me.TextBox5.Text
+                    MsgBox((My.Resources.patient_Message2), MsgBoxStyle.Critical)
                 End If
-                RsPatient2.Fields("memo").Value = Me.TextBox6.Text
-                RsPatient2.Fields("Picture").Value = Me.TextBox7.Text
-                RsPatient2.Update()
-                RsPatient2.Close()
-
-                MsgBox((My.Resources.patient_Message1), MsgBoxStyle.Information)
-                NewPatientResistered = False
-                Pat_Updated = True
-
-                Me.Close()
-            Else
-                MsgBox((My.Resources.patient_Message2), MsgBoxStyle.Critical)
             End If
-        End If
+        Finally
+            ' A failed save leaves the recordset open with its pending edits. They are dropped and
+            ' the recordset closed, so the next save can open it again.
+            If RsPatient2.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                If RsPatient2.EditMode <> ADODB.EditModeEnum.adEditNone Then RsPatient2.CancelUpdate()
+                RsPatient2.Close()
+            End If
+        End Try
     End Sub
 
     ''' <summary>
@@ -230,6 +239,7 @@ Public Class FPatient
 
                 Patient_Pic.SizeMode = PictureBoxSizeMode.Zoom
                 Dim fileName As String = OpenFileDialog.FileName
+                If Patient_Pic.Image IsNot Nothing Then Patient_Pic.Image.Dispose()
                 Patient_Pic.Image = System.Drawing.Image.FromFile(fileName)
                 TextBox7.Text = OpenFileDialog.FileName
 
@@ -343,8 +353,10 @@ Public Class FPatient
     End Sub
 
     Private Sub FPatient_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' Closes the capture even if the form shuts while the camera is still running.
+        ' Closes the capture even if the form shuts while the camera is still running, and
+        ' releases the photo file.
         DsCapture1.Close(True)
+        If Patient_Pic.Image IsNot Nothing Then Patient_Pic.Image.Dispose()
 
     End Sub
 
@@ -380,8 +392,8 @@ Public Class FPatient
 
     ''' <summary>
     ''' Runs once for each snapshot frame. It shows the frame, copies it to the clipboard, saves it
-    ''' as a JPEG and points the patient photo at that file. Errors are swallowed, so a failed save
-    ''' leaves the earlier photo and path in place.
+    ''' as a JPEG and points the patient photo at that file. A failed save is shown and leaves the
+    ''' earlier photo and path in place.
     ''' </summary>
     Private Sub GenericFilter1_ProcessData(ByVal Sender As Object, ByVal Args As Mitov.VideoLab.ProcessVideoNotifyArgs) Handles GenericFilter1.ProcessData
 
@@ -416,12 +428,14 @@ Public Class FPatient
             With Patient_Pic
                 .SizeMode = PictureBoxSizeMode.StretchImage
                 ' Image.FromFile keeps the file open while the picture is shown, so the file
-                ' cannot be replaced or deleted during that time.
+                ' cannot be replaced or deleted during that time; the earlier picture is released.
+                If .Image IsNot Nothing Then .Image.Dispose()
                 .Image = System.Drawing.Image.FromFile(picpath)
                 TextBox7.Text = picpath
             End With
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub

@@ -72,6 +72,7 @@ Public Class Form_Camera
         If IsCamera = True Then                 'カメラがある場合のみ実行
             DsVideoLogger1.Enabled = False
         End If
+        Me.Cursor = Cursors.Default
         myFunction = True
         If myFunction = True Then
             AVIRecodeOK = True
@@ -276,10 +277,10 @@ Public Class Form_Camera
         Select Case mMode
             Case 0                  '編集オープニング改録画
                 tsTime = DateTime.Now.Subtract(myTime.timeStart)
-                ' Elapsed time shows as seconds and tenths; a full minute is folded into the
-                ' seconds, so 1 min 15.34 s reads "75.3", since Int(340 / 100) = 3.
-                If tsTime.Minutes = 1 Then
-                    TextBox1.Text = Format(tsTime.Seconds + 60, "00") & "." & _
+                ' Elapsed time shows as seconds and tenths; whole minutes are folded into the
+                ' seconds, so 2 min 15.34 s reads "135.3", since Int(340 / 100) = 3.
+                If tsTime.TotalMinutes >= 1 Then
+                    TextBox1.Text = Format(Int(tsTime.TotalSeconds), "00") & "." & _
                                 Format(Int(tsTime.Milliseconds / 100), "0")
                 Else
                     TextBox1.Text = Format(tsTime.Seconds, "00") & "." & _

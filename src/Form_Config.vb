@@ -55,10 +55,11 @@ Public Class Form_Config
 
             ' Keep this order. Selecting a camera refills the output and format lists, and
             ' selecting an output refills the format list. Setting a later box first would be
-            ' wiped.
-            ComboBox_Camera1.SelectedIndex = Torveno_INI.INI_Device
-            ComboBox_Output1.SelectedIndex = Torveno_INI.INI_Output
-            ComboBox_Format1.SelectedIndex = Torveno_INI.INI_Format
+            ' wiped. A stored index beyond this PC's list, as after a camera was unplugged,
+            ' leaves the box as it is.
+            If ComboBox_Camera1.Items.Count > Torveno_INI.INI_Device Then ComboBox_Camera1.SelectedIndex = Torveno_INI.INI_Device
+            If ComboBox_Output1.Items.Count > Torveno_INI.INI_Output Then ComboBox_Output1.SelectedIndex = Torveno_INI.INI_Output
+            If ComboBox_Format1.Items.Count > Torveno_INI.INI_Format Then ComboBox_Format1.SelectedIndex = Torveno_INI.INI_Format
         End If
 
         'EncorderはPC依存なし

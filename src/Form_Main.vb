@@ -350,7 +350,9 @@ Public Class Form_Main
                     .SizeMode = PictureBoxSizeMode.Zoom
                     wkFName = Item.SubItems(10).Text
                     If (System.IO.File.Exists(wkFName) = True) Then
-                        ' Image.FromFile keeps the file locked while the image is in use.
+                        ' Image.FromFile keeps the file locked while the image is in use, so the
+                        ' earlier picture is released when it is replaced.
+                        If .Image IsNot Nothing Then .Image.Dispose()
                         .Image = Image.FromFile(wkFName)
                     Else
                         ' 写真ファイルが無い場合には no Image.jpg に差し替え
@@ -363,6 +365,7 @@ Public Class Form_Main
                         ' When even the placeholder is missing, the previous picture stays on
                         ' screen.
                         If (Dir(wkFName) <> "") Then
+                            If .Image IsNot Nothing Then .Image.Dispose()
                             .Image = Image.FromFile(wkFName)
                         End If
                     End If
@@ -376,6 +379,7 @@ Public Class Form_Main
                         wkFNmae2 = IO.Path.Combine(Torveno_INI.INI_DataPath, "picture", "NOImage_en.jpg")
                     End If
                     If (Dir(wkFNmae2) <> "") Then
+                        If .Image IsNot Nothing Then .Image.Dispose()
                         .Image = Image.FromFile(wkFNmae2)
                     End If
                 End With
@@ -1091,8 +1095,10 @@ Public Class Form_Main
             CurrentData.TestID = Item.SubItems(0).Text
             TextBox1.Text = CurrentData.TestID
             Current_Num_Data = Item.Index           ' データIDの保存
-            ' Index 8 is the AVIFileName column added in UpdateResult. Index 0 is Test_ID.
+            ' Index 8 is the AVIFileName column added in UpdateResult, 9 its save time. Index 0 is
+            ' Test_ID.
             CurrentData.AVIFileName = Item.SubItems(8).Text
+            CurrentData.mSampTime = CDbl(Item.SubItems(9).Text)
         Next
     End Sub
 
@@ -1196,7 +1202,9 @@ Public Class Form_Main
     '
     Private Sub SetGraph()
         ' A new bitmap is made on each call at the current size of the box. g draws on this bitmap
-        ' until the next call.
+        ' until the next call, which releases both.
+        If g IsNot Nothing Then g.Dispose()
+        If Me.PictureBox_G1.Image IsNot Nothing Then Me.PictureBox_G1.Image.Dispose()
         Me.PictureBox_G1.Image = New Bitmap(PictureBox_G1.Width, PictureBox_G1.Height)
         g = Graphics.FromImage(Me.PictureBox_G1.Image)
 
@@ -1412,6 +1420,9 @@ Public Class Form_Main
                     End Select
             End Select
         Next
+        f_size_nomal.Dispose()
+        big_size.Dispose()
+        small_size.Dispose()
     End Sub
 
     '
@@ -1472,8 +1483,11 @@ Public Class Form_Main
             TextFile.Close()
         Catch ex As Exception
             ' The writer is closed on both paths, so the file is released even when reading the
-            ' database throws.
+            ' database throws. The recordsets left open are closed and the failure is shown.
             TextFile.Close()
+            If RsData.State <> ADODB.ObjectStateEnum.adStateClosed Then RsData.Close()
+            If RsPatient.State <> ADODB.ObjectStateEnum.adStateClosed Then RsPatient.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -1491,8 +1505,8 @@ Public Class Form_Main
                     ADODB.CursorTypeEnum.adOpenDynamic, _
                     ADODB.LockTypeEnum.adLockOptimistic)
         While (RsPatient.EOF = False)
-            strPatInfo = CheckNULL(RsPatient![PatientID].Value)
-            strPatInfo = strPatInfo & "," & CheckNULL(RsPatient![PatientName].Value)
+            strPatInfo = CsvField(CheckNULL(RsPatient![PatientID].Value))
+            strPatInfo = strPatInfo & "," & CsvField(CheckNULL(RsPatient![PatientName].Value))
 
             Dim strTmp As String
             ' 被験者の性別を文字列に変換してリストに表示
@@ -1519,8 +1533,8 @@ Public Class Form_Main
                 strPatInfo = strPatInfo & "," & Hand_STR(CheckNULL(RsPatient![Involved].Value))
             End If
 
-            strPatInfo = strPatInfo & "," & CheckNULL(RsPatient![Disease].Value)
-            strPatInfo = strPatInfo & "," & CheckNULL(RsPatient![Diagnosis].Value)
+            strPatInfo = strPatInfo & "," & CsvField(CheckNULL(RsPatient![Disease].Value))
+            strPatInfo = strPatInfo & "," & CsvField(CheckNULL(RsPatient![Diagnosis].Value))
 
             ' 被験者の手術日を付加
             If (CDate(RsPatient![Operation_Date].Value) <> EmptyDate) Then
@@ -1530,7 +1544,7 @@ Public Class Form_Main
             End If
 
             ' 被験者のMEMOを付加
-            strPatInfo = strPatInfo & "," & CheckNULL(RsPatient![MEMO].Value)
+            strPatInfo = strPatInfo & "," & CsvField(CheckNULL(RsPatient![MEMO].Value))
 
             'テストデータの処理
             RsData.Open("[data] where [GlobalID]='" & Replace(CStr(RsPatient![GlobalID].Value), "'", "''") & "'", DB_Torveno, _
@@ -1573,6 +1587,15 @@ Public Class Form_Main
         ' 被験者の数保存
         Num_patient = i - 1
     End Sub
+
+    ''' <summary>
+    ''' A free-text field as one CSV field: text holding a comma, a quote or a line break is quoted,
+    ''' with its quotes doubled.
+    ''' </summary>
+    Private Function CsvField(ByVal aStr As String) As String
+        If aStr.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return aStr
+        Return """" & aStr.Replace("""", """""") & """"
+    End Function
 
     '　チェックボックス　データの取り込み
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Show_Report.Click

@@ -49,7 +49,7 @@ Partial Class Form_SplashScreen
         Me.Version.Name = "Version"
         Me.Version.Size = New System.Drawing.Size(186, 20)
         Me.Version.TabIndex = 5
-        Me.Version.Text = "Version {0}.{1:01}"
+        Me.Version.Text = "Version {0}.{1:00}"
         Me.Version.UseMnemonic = False
         '
         'Form_SplashScreen

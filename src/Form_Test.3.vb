@@ -43,95 +43,100 @@ Partial Public Class Form_Test
             ' on an empty list throws.
             SetCombo()
             With RsData
-                ' Single quotes are doubled so the ID values stay inside the quoted SQL literals.
-                .Open("[data] where [GlobalID]='" & Replace(CurrentPatient.GlobalID, "'", "''") & "' and [Test_ID]='" & Replace(CurrentData.TestID, "'", "''") & "'", DB_Torveno, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                ComboBox_Test01.SelectedIndex = .Fields("Test_Hand").Value
-                ComboBox_Test04.SelectedIndex = .Fields("Test_Side").Value
-                TextBox2.Text = .Fields("month").Value
-                TextBox_Test02.Text = .Fields("TestDate").Value
-                TextBox_Test03.Text = .Fields("Test_Person").Value
-                mBackAVIName = CheckNULL(.Fields("AVIFileName").Value)
+                Try
+                    ' Single quotes are doubled so the ID values stay inside the quoted SQL literals.
+                    .Open("[data] where [GlobalID]='" & Replace(CurrentPatient.GlobalID, "'", "''") & "' and [Test_ID]='" & Replace(CurrentData.TestID, "'", "''") & "'", DB_Torveno, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    ComboBox_Test01.SelectedIndex = .Fields("Test_Hand").Value
+                    ComboBox_Test04.SelectedIndex = .Fields("Test_Side").Value
+                    TextBox2.Text = .Fields("month").Value
+                    TextBox_Test02.Text = .Fields("TestDate").Value
+                    TextBox_Test03.Text = .Fields("Test_Person").Value
+                    mBackAVIName = CheckNULL(.Fields("AVIFileName").Value)
 
-                Item02 = Dir(mBackAVIName)
+                    Item02 = Dir(mBackAVIName)
 
-                ' The replay button is shown only when a file name is stored and that file is
-                ' still on disk.
-                If Dir(mBackAVIName) <> "" And mBackAVIName <> "" Then
-                    DsVideoPlayer1.FileName = mBackAVIName
-                    Button3.Visible = True
-                Else
-                    Button3.Visible = False
-                End If
+                    ' The replay button is shown only when a file name is stored and that file is
+                    ' still on disk.
+                    If Dir(mBackAVIName) <> "" And mBackAVIName <> "" Then
+                        DsVideoPlayer1.FileName = mBackAVIName
+                        Button3.Visible = True
+                    Else
+                        Button3.Visible = False
+                    End If
 
-                ' Each score field holds a list index, not the shown score. A null value, or an
-                ' index outside the list, makes this assignment throw.
-                ComboBox_Semes01.SelectedIndex = .Fields("SMS_01").Value
-                ComboBox_Semes02.SelectedIndex = .Fields("SMS_02").Value
-                ComboBox_Semes03.SelectedIndex = .Fields("SMS_03").Value
-                ComboBox_Semes04.SelectedIndex = .Fields("SMS_04").Value
-                ComboBox_Semes05.SelectedIndex = .Fields("SMS_05").Value
-                ComboBox_Semes06.SelectedIndex = .Fields("SMS_06").Value
-                ComboBox_S2PD01.SelectedIndex = .Fields("S2PD_01").Value
-                ComboBox_S2PD02.SelectedIndex = .Fields("S2PD_02").Value
-                ' With Option Strict Off, each field value is converted to Boolean implicitly.
-                CheckBox1.Checked = .Fields("STI_01").Value
-                CheckBox2.Checked = .Fields("STI_02").Value
-                CheckBox3.Checked = .Fields("STI_03").Value
-                CheckBox4.Checked = .Fields("STI_04").Value
-                CheckBox5.Checked = .Fields("STI_05").Value
-                CheckBox6.Checked = .Fields("STI_06").Value
-                CheckBox7.Checked = .Fields("STI_07").Value
-                CheckBox8.Checked = .Fields("STI_08").Value
-                CheckBox9.Checked = .Fields("STI_09").Value
-                CheckBox10.Checked = .Fields("STI_10").Value
-                CheckBox11.Checked = .Fields("STI_11").Value
-                CheckBox12.Checked = .Fields("STI_12").Value
-                CheckBox13.Checked = .Fields("STI_13").Value
-                CheckBox14.Checked = .Fields("STI_14").Value
-                CheckBox15.Checked = .Fields("STI_15").Value
-                CheckBox16.Checked = .Fields("STI_16").Value
-                CheckBox17.Checked = .Fields("STI_17").Value
-                CheckBox18.Checked = .Fields("STI_18").Value
-                CheckBox20.Checked = .Fields("STI_20").Value
-                CheckBox21.Checked = .Fields("STI_21").Value
-                CheckBox22.Checked = .Fields("STI_22").Value
-                CheckBox23.Checked = .Fields("STI_23").Value
-                CheckBox24.Checked = .Fields("STI_24").Value
-                CheckBox25.Checked = .Fields("STI_25").Value
-                CheckBox26.Checked = .Fields("STI_26").Value
-                CheckBox27.Checked = .Fields("STI_27").Value
-                CheckBox28.Checked = .Fields("STI_28").Value
-                CheckBox29.Checked = .Fields("STI_29").Value
-                CheckBox30.Checked = .Fields("STI_30").Value
-                CheckBox31.Checked = .Fields("STI_31").Value
-                CheckBox32.Checked = .Fields("STI_32").Value
-                CheckBox33.Checked = .Fields("STI_33").Value
-                CheckBox34.Checked = .Fields("STI_34").Value
-                CheckBox35.Checked = .Fields("STI_35").Value
-                CheckBox36.Checked = .Fields("STI_36").Value
-                CheckBox37.Checked = .Fields("STI_37").Value
-                ' The solo lists run from 4 down to 0, so a stored index of 1 shows "3".
-                ComboBox_solo01.SelectedIndex = .Fields("SLM_01").Value
-                ComboBox_solo02.SelectedIndex = .Fields("SLM_02").Value
-                ComboBox_solo03.SelectedIndex = .Fields("SLM_03").Value
-                ' The MMT lists run from 5 down to 0, so a stored index of 2 shows "3".
-                ComboBox_MMT01.SelectedIndex = .Fields("MMT_01").Value
-                ComboBox_MMT02.SelectedIndex = .Fields("MMT_02").Value
-                ComboBox_MMT03.SelectedIndex = .Fields("MMT_03").Value
-                ComboBox_MMT04.SelectedIndex = .Fields("MMT_04").Value
-                ' Jamar is restored by text, not by index, and a null field leaves the box blank.
-                ' Because its list starts at 0, index and value match anyway.
-                If Not IsDBNull(.Fields("JMR_01").Value) Then ComboBox_Jamar01.Text = .Fields("JMR_01").Value
-                If Not IsDBNull(.Fields("JMR_02").Value) Then ComboBox_Jamar02.Text = .Fields("JMR_02").Value
-                If Not IsDBNull(.Fields("JMR_03").Value) Then ComboBox_Jamar03.Text = .Fields("JMR_03").Value
-                If Not IsDBNull(.Fields("JMR_04").Value) Then ComboBox_Jamar04.Text = .Fields("JMR_04").Value
-                If Not IsDBNull(.Fields("JMR_05").Value) Then ComboBox_Jamar05.Text = .Fields("JMR_05").Value
-                If Not IsDBNull(.Fields("JMR_06").Value) Then ComboBox_Jamar06.Text = .Fields("JMR_06").Value
-                ' Itami lists keep ITAMI_STR order, so the stored index i shows ITAMI_STR(i).
-                ComboBox_Itami01.SelectedIndex = .Fields("Itami_01").Value
-                ComboBox_Itami02.SelectedIndex = .Fields("Itami_02").Value
-                .MoveLast()
-                .Close()
+                    ' Each score field holds a list index, not the shown score. A null value, or an
+                    ' index outside the list, makes this assignment throw.
+                    ComboBox_Semes01.SelectedIndex = .Fields("SMS_01").Value
+                    ComboBox_Semes02.SelectedIndex = .Fields("SMS_02").Value
+                    ComboBox_Semes03.SelectedIndex = .Fields("SMS_03").Value
+                    ComboBox_Semes04.SelectedIndex = .Fields("SMS_04").Value
+                    ComboBox_Semes05.SelectedIndex = .Fields("SMS_05").Value
+                    ComboBox_Semes06.SelectedIndex = .Fields("SMS_06").Value
+                    ComboBox_S2PD01.SelectedIndex = .Fields("S2PD_01").Value
+                    ComboBox_S2PD02.SelectedIndex = .Fields("S2PD_02").Value
+                    ' With Option Strict Off, each field value is converted to Boolean implicitly.
+                    CheckBox1.Checked = .Fields("STI_01").Value
+                    CheckBox2.Checked = .Fields("STI_02").Value
+                    CheckBox3.Checked = .Fields("STI_03").Value
+                    CheckBox4.Checked = .Fields("STI_04").Value
+                    CheckBox5.Checked = .Fields("STI_05").Value
+                    CheckBox6.Checked = .Fields("STI_06").Value
+                    CheckBox7.Checked = .Fields("STI_07").Value
+                    CheckBox8.Checked = .Fields("STI_08").Value
+                    CheckBox9.Checked = .Fields("STI_09").Value
+                    CheckBox10.Checked = .Fields("STI_10").Value
+                    CheckBox11.Checked = .Fields("STI_11").Value
+                    CheckBox12.Checked = .Fields("STI_12").Value
+                    CheckBox13.Checked = .Fields("STI_13").Value
+                    CheckBox14.Checked = .Fields("STI_14").Value
+                    CheckBox15.Checked = .Fields("STI_15").Value
+                    CheckBox16.Checked = .Fields("STI_16").Value
+                    CheckBox17.Checked = .Fields("STI_17").Value
+                    CheckBox18.Checked = .Fields("STI_18").Value
+                    CheckBox20.Checked = .Fields("STI_20").Value
+                    CheckBox21.Checked = .Fields("STI_21").Value
+                    CheckBox22.Checked = .Fields("STI_22").Value
+                    CheckBox23.Checked = .Fields("STI_23").Value
+                    CheckBox24.Checked = .Fields("STI_24").Value
+                    CheckBox25.Checked = .Fields("STI_25").Value
+                    CheckBox26.Checked = .Fields("STI_26").Value
+                    CheckBox27.Checked = .Fields("STI_27").Value
+                    CheckBox28.Checked = .Fields("STI_28").Value
+                    CheckBox29.Checked = .Fields("STI_29").Value
+                    CheckBox30.Checked = .Fields("STI_30").Value
+                    CheckBox31.Checked = .Fields("STI_31").Value
+                    CheckBox32.Checked = .Fields("STI_32").Value
+                    CheckBox33.Checked = .Fields("STI_33").Value
+                    CheckBox34.Checked = .Fields("STI_34").Value
+                    CheckBox35.Checked = .Fields("STI_35").Value
+                    CheckBox36.Checked = .Fields("STI_36").Value
+                    CheckBox37.Checked = .Fields("STI_37").Value
+                    ' The solo lists run from 4 down to 0, so a stored index of 1 shows "3".
+                    ComboBox_solo01.SelectedIndex = .Fields("SLM_01").Value
+                    ComboBox_solo02.SelectedIndex = .Fields("SLM_02").Value
+                    ComboBox_solo03.SelectedIndex = .Fields("SLM_03").Value
+                    ' The MMT lists run from 5 down to 0, so a stored index of 2 shows "3".
+                    ComboBox_MMT01.SelectedIndex = .Fields("MMT_01").Value
+                    ComboBox_MMT02.SelectedIndex = .Fields("MMT_02").Value
+                    ComboBox_MMT03.SelectedIndex = .Fields("MMT_03").Value
+                    ComboBox_MMT04.SelectedIndex = .Fields("MMT_04").Value
+                    ' Jamar is restored by text, not by index, and a null field leaves the box blank.
+                    ' Because its list starts at 0, index and value match anyway.
+                    If Not IsDBNull(.Fields("JMR_01").Value) Then ComboBox_Jamar01.Text = .Fields("JMR_01").Value
+                    If Not IsDBNull(.Fields("JMR_02").Value) Then ComboBox_Jamar02.Text = .Fields("JMR_02").Value
+                    If Not IsDBNull(.Fields("JMR_03").Value) Then ComboBox_Jamar03.Text = .Fields("JMR_03").Value
+                    If Not IsDBNull(.Fields("JMR_04").Value) Then ComboBox_Jamar04.Text = .Fields("JMR_04").Value
+                    If Not IsDBNull(.Fields("JMR_05").Value) Then ComboBox_Jamar05.Text = .Fields("JMR_05").Value
+                    If Not IsDBNull(.Fields("JMR_06").Value) Then ComboBox_Jamar06.Text = .Fields("JMR_06").Value
+                    ' Itami lists keep ITAMI_STR order, so the stored index i shows ITAMI_STR(i).
+                    ComboBox_Itami01.SelectedIndex = .Fields("Itami_01").Value
+                    ComboBox_Itami02.SelectedIndex = .Fields("Itami_02").Value
+                    .MoveLast()
+                    .Close()
+                Finally
+                    ' A row that cannot be shown still releases the recordset.
+                    If .State <> ADODB.ObjectStateEnum.adStateClosed Then .Close()
+                End Try
             End With
         End If
 

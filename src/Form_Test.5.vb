@@ -15,216 +15,225 @@ Partial Public Class Form_Test
             ' True saves a new row and False overwrites the row the form was opened for. Both
             ' branches write the same field list, so a field added to one must be added to the
             ' other.
-            If New_OR_Edit Then
-                '新規保存の場合データベースに新規データを追加する
-                'dataテーブルを開く
-                RsData.Open("[Data]", DB_Torveno, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            Try
+                If New_OR_Edit Then
+                    '新規保存の場合データベースに新規データを追加する
+                    'dataテーブルを開く
+                    RsData.Open("[Data]", DB_Torveno, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
-                RsData.AddNew()
+                    RsData.AddNew()
 
-                'TestIDは検査開始日時で行く
-                Dim PK_TestID As Date = Now
+                    'TestIDは検査開始日時で行く
+                    Dim PK_TestID As Date = Now
 
-                '患者IDをセットする
-                RsData.Fields("GlobalID").Value = CurrentPatient.GlobalID
+                    '患者IDをセットする
+                    RsData.Fields("GlobalID").Value = CurrentPatient.GlobalID
 
-                ' Test_ID is the clock time at save, not the test date. Together with GlobalID it
-                ' is the key that the edit branch later matches on, so it is written only here and
-                ' never rewritten.
-                RsData.Fields("Test_ID").Value = PK_TestID
+                    ' Test_ID is the clock time at save, not the test date. Together with GlobalID it
+                    ' is the key that the edit branch later matches on, so it is written only here and
+                    ' never rewritten.
+                    RsData.Fields("Test_ID").Value = PK_TestID
 
-                RsData.Fields("TestDate").Value = TextBox_Test02.Text
-                ' Combo positions are stored, not item text, so the item order of each list
-                ' defines the stored code. Hand and side always have a selection because
-                ' CheckInput requires one. Other combos store -1 when left empty.
-                RsData.Fields("Test_hand").Value = ComboBox_Test01.SelectedIndex
-                RsData.Fields("Test_Side").Value = ComboBox_Test04.SelectedIndex
-                ' Dominant is copied from the patient at save time, and an edit refreshes it from
-                ' the current patient.
-                RsData.Fields("Dominant").Value = CurrentPatient.Dominant
-                ' The months text is stored as typed. TextChanged has already checked that it is
-                ' numeric.
-                RsData.Fields("month").Value = TextBox2.Text   '検査から術後の月数
-                RsData.Fields("Test_Person").Value = TextBox_Test03.Text
+                    RsData.Fields("TestDate").Value = TextBox_Test02.Text
+                    ' Combo positions are stored, not item text, so the item order of each list
+                    ' defines the stored code. Hand and side always have a selection because
+                    ' CheckInput requires one. Other combos store -1 when left empty.
+                    RsData.Fields("Test_hand").Value = ComboBox_Test01.SelectedIndex
+                    RsData.Fields("Test_Side").Value = ComboBox_Test04.SelectedIndex
+                    ' Dominant is copied from the patient at save time, and an edit refreshes it from
+                    ' the current patient.
+                    RsData.Fields("Dominant").Value = CurrentPatient.Dominant
+                    ' The months text is stored as typed. TextChanged has already checked that it is
+                    ' numeric.
+                    RsData.Fields("month").Value = TextBox2.Text   '検査から術後の月数
+                    RsData.Fields("Test_Person").Value = TextBox_Test03.Text
 
-                'VASはデータベースに無し
-                RsData.Fields("SMS_01").Value = ComboBox_Semes01.SelectedIndex
-                RsData.Fields("SMS_02").Value = ComboBox_Semes02.SelectedIndex
-                RsData.Fields("SMS_03").Value = ComboBox_Semes03.SelectedIndex
-                RsData.Fields("SMS_04").Value = ComboBox_Semes04.SelectedIndex
-                RsData.Fields("SMS_05").Value = ComboBox_Semes05.SelectedIndex
-                RsData.Fields("SMS_06").Value = ComboBox_Semes06.SelectedIndex
-                RsData.Fields("S2PD_01").Value = ComboBox_S2PD01.SelectedIndex
-                RsData.Fields("S2PD_02").Value = ComboBox_S2PD02.SelectedIndex
-                ' Checkbox and field numbers skip 19 in both branches. Keep the two lists in step
-                ' when adding items.
-                RsData.Fields("STI_01").Value = CheckBox1.Checked
-                RsData.Fields("STI_02").Value = CheckBox2.Checked
-                RsData.Fields("STI_03").Value = CheckBox3.Checked
-                RsData.Fields("STI_04").Value = CheckBox4.Checked
-                RsData.Fields("STI_05").Value = CheckBox5.Checked
-                RsData.Fields("STI_06").Value = CheckBox6.Checked
-                RsData.Fields("STI_07").Value = CheckBox7.Checked
-                RsData.Fields("STI_08").Value = CheckBox8.Checked
-                RsData.Fields("STI_09").Value = CheckBox9.Checked
-                RsData.Fields("STI_10").Value = CheckBox10.Checked
-                RsData.Fields("STI_11").Value = CheckBox11.Checked
-                RsData.Fields("STI_12").Value = CheckBox12.Checked
-                RsData.Fields("STI_13").Value = CheckBox13.Checked
-                RsData.Fields("STI_14").Value = CheckBox14.Checked
-                RsData.Fields("STI_15").Value = CheckBox15.Checked
-                RsData.Fields("STI_16").Value = CheckBox16.Checked
-                RsData.Fields("STI_17").Value = CheckBox17.Checked
-                RsData.Fields("STI_18").Value = CheckBox18.Checked
-                RsData.Fields("STI_20").Value = CheckBox20.Checked
-                RsData.Fields("STI_21").Value = CheckBox21.Checked
-                RsData.Fields("STI_22").Value = CheckBox22.Checked
-                RsData.Fields("STI_23").Value = CheckBox23.Checked
-                RsData.Fields("STI_24").Value = CheckBox24.Checked
-                RsData.Fields("STI_25").Value = CheckBox25.Checked
-                RsData.Fields("STI_26").Value = CheckBox26.Checked
-                RsData.Fields("STI_27").Value = CheckBox27.Checked
-                RsData.Fields("STI_28").Value = CheckBox28.Checked
-                RsData.Fields("STI_29").Value = CheckBox29.Checked
-                RsData.Fields("STI_30").Value = CheckBox30.Checked
-                RsData.Fields("STI_31").Value = CheckBox31.Checked
-                RsData.Fields("STI_32").Value = CheckBox32.Checked
-                RsData.Fields("STI_33").Value = CheckBox33.Checked
-                RsData.Fields("STI_34").Value = CheckBox34.Checked
-                RsData.Fields("STI_35").Value = CheckBox35.Checked
-                RsData.Fields("STI_36").Value = CheckBox36.Checked
-                RsData.Fields("STI_37").Value = CheckBox37.Checked
-                RsData.Fields("SLM_01").Value = ComboBox_solo01.SelectedIndex
-                RsData.Fields("SLM_02").Value = ComboBox_solo02.SelectedIndex
-                RsData.Fields("SLM_03").Value = ComboBox_solo03.SelectedIndex
-                RsData.Fields("MMT_01").Value = ComboBox_MMT01.SelectedIndex
-                RsData.Fields("MMT_02").Value = ComboBox_MMT02.SelectedIndex
-                RsData.Fields("MMT_03").Value = ComboBox_MMT03.SelectedIndex
-                RsData.Fields("MMT_04").Value = ComboBox_MMT04.SelectedIndex
-                ' A grip value is written only when its box has text. CInt rounds before the value
-                ' is stored as a string, so "23.6" is saved as "24". Text that is not numeric
-                ' raises an error before Update runs.
-                If Not ComboBox_Jamar01.Text = "" Then RsData.Fields("JMR_01").Value = CStr(CInt(ComboBox_Jamar01.Text))
-                If Not ComboBox_Jamar02.Text = "" Then RsData.Fields("JMR_02").Value = CStr(CInt(ComboBox_Jamar02.Text))
-                If Not ComboBox_Jamar03.Text = "" Then RsData.Fields("JMR_03").Value = CStr(CInt(ComboBox_Jamar03.Text))
-                If Not ComboBox_Jamar04.Text = "" Then RsData.Fields("JMR_04").Value = CStr(CInt(ComboBox_Jamar04.Text))
-                If Not ComboBox_Jamar05.Text = "" Then RsData.Fields("JMR_05").Value = CStr(CInt(ComboBox_Jamar05.Text))
-                If Not ComboBox_Jamar06.Text = "" Then RsData.Fields("JMR_06").Value = CStr(CInt(ComboBox_Jamar06.Text))
-                RsData.Fields("Itami_01").Value = ComboBox_Itami01.SelectedIndex
-                RsData.Fields("Itami_02").Value = ComboBox_Itami02.SelectedIndex
+                    'VASはデータベースに無し
+                    RsData.Fields("SMS_01").Value = ComboBox_Semes01.SelectedIndex
+                    RsData.Fields("SMS_02").Value = ComboBox_Semes02.SelectedIndex
+                    RsData.Fields("SMS_03").Value = ComboBox_Semes03.SelectedIndex
+                    RsData.Fields("SMS_04").Value = ComboBox_Semes04.SelectedIndex
+                    RsData.Fields("SMS_05").Value = ComboBox_Semes05.SelectedIndex
+                    RsData.Fields("SMS_06").Value = ComboBox_Semes06.SelectedIndex
+                    RsData.Fields("S2PD_01").Value = ComboBox_S2PD01.SelectedIndex
+                    RsData.Fields("S2PD_02").Value = ComboBox_S2PD02.SelectedIndex
+                    ' Checkbox and field numbers skip 19 in both branches. Keep the two lists in step
+                    ' when adding items.
+                    RsData.Fields("STI_01").Value = CheckBox1.Checked
+                    RsData.Fields("STI_02").Value = CheckBox2.Checked
+                    RsData.Fields("STI_03").Value = CheckBox3.Checked
+                    RsData.Fields("STI_04").Value = CheckBox4.Checked
+                    RsData.Fields("STI_05").Value = CheckBox5.Checked
+                    RsData.Fields("STI_06").Value = CheckBox6.Checked
+                    RsData.Fields("STI_07").Value = CheckBox7.Checked
+                    RsData.Fields("STI_08").Value = CheckBox8.Checked
+                    RsData.Fields("STI_09").Value = CheckBox9.Checked
+                    RsData.Fields("STI_10").Value = CheckBox10.Checked
+                    RsData.Fields("STI_11").Value = CheckBox11.Checked
+                    RsData.Fields("STI_12").Value = CheckBox12.Checked
+                    RsData.Fields("STI_13").Value = CheckBox13.Checked
+                    RsData.Fields("STI_14").Value = CheckBox14.Checked
+                    RsData.Fields("STI_15").Value = CheckBox15.Checked
+                    RsData.Fields("STI_16").Value = CheckBox16.Checked
+                    RsData.Fields("STI_17").Value = CheckBox17.Checked
+                    RsData.Fields("STI_18").Value = CheckBox18.Checked
+                    RsData.Fields("STI_20").Value = CheckBox20.Checked
+                    RsData.Fields("STI_21").Value = CheckBox21.Checked
+                    RsData.Fields("STI_22").Value = CheckBox22.Checked
+                    RsData.Fields("STI_23").Value = CheckBox23.Checked
+                    RsData.Fields("STI_24").Value = CheckBox24.Checked
+                    RsData.Fields("STI_25").Value = CheckBox25.Checked
+                    RsData.Fields("STI_26").Value = CheckBox26.Checked
+                    RsData.Fields("STI_27").Value = CheckBox27.Checked
+                    RsData.Fields("STI_28").Value = CheckBox28.Checked
+                    RsData.Fields("STI_29").Value = CheckBox29.Checked
+                    RsData.Fields("STI_30").Value = CheckBox30.Checked
+                    RsData.Fields("STI_31").Value = CheckBox31.Checked
+                    RsData.Fields("STI_32").Value = CheckBox32.Checked
+                    RsData.Fields("STI_33").Value = CheckBox33.Checked
+                    RsData.Fields("STI_34").Value = CheckBox34.Checked
+                    RsData.Fields("STI_35").Value = CheckBox35.Checked
+                    RsData.Fields("STI_36").Value = CheckBox36.Checked
+                    RsData.Fields("STI_37").Value = CheckBox37.Checked
+                    RsData.Fields("SLM_01").Value = ComboBox_solo01.SelectedIndex
+                    RsData.Fields("SLM_02").Value = ComboBox_solo02.SelectedIndex
+                    RsData.Fields("SLM_03").Value = ComboBox_solo03.SelectedIndex
+                    RsData.Fields("MMT_01").Value = ComboBox_MMT01.SelectedIndex
+                    RsData.Fields("MMT_02").Value = ComboBox_MMT02.SelectedIndex
+                    RsData.Fields("MMT_03").Value = ComboBox_MMT03.SelectedIndex
+                    RsData.Fields("MMT_04").Value = ComboBox_MMT04.SelectedIndex
+                    ' A grip value is written only when its box has text. CInt rounds before the value
+                    ' is stored as a string, so "23.6" is saved as "24". Text that is not numeric
+                    ' raises an error before Update runs.
+                    If Not ComboBox_Jamar01.Text = "" Then RsData.Fields("JMR_01").Value = CStr(CInt(ComboBox_Jamar01.Text))
+                    If Not ComboBox_Jamar02.Text = "" Then RsData.Fields("JMR_02").Value = CStr(CInt(ComboBox_Jamar02.Text))
+                    If Not ComboBox_Jamar03.Text = "" Then RsData.Fields("JMR_03").Value = CStr(CInt(ComboBox_Jamar03.Text))
+                    If Not ComboBox_Jamar04.Text = "" Then RsData.Fields("JMR_04").Value = CStr(CInt(ComboBox_Jamar04.Text))
+                    If Not ComboBox_Jamar05.Text = "" Then RsData.Fields("JMR_05").Value = CStr(CInt(ComboBox_Jamar05.Text))
+                    If Not ComboBox_Jamar06.Text = "" Then RsData.Fields("JMR_06").Value = CStr(CInt(ComboBox_Jamar06.Text))
+                    RsData.Fields("Itami_01").Value = ComboBox_Itami01.SelectedIndex
+                    RsData.Fields("Itami_02").Value = ComboBox_Itami02.SelectedIndex
 
-                '2008.11.26
-                If AVIRecodeOK Then
-                    RsData.Fields("AVIFileName").Value = TestAVIFileName    'ファイル名格納
-                    RsData.Fields("AVISaveTime").Value = SaveTime           'action時間格納
+                    '2008.11.26
+                    If AVIRecodeOK Then
+                        RsData.Fields("AVIFileName").Value = TestAVIFileName    'ファイル名格納
+                        RsData.Fields("AVISaveTime").Value = SaveTime           'action時間格納
+                    End If
+
+                    ' Close releases the recordset so the next save can call Open on it again.
+                    RsData.Update()
+                    RsData.Close()
+
+                    ' This is set only after Update has succeeded.
+                    Updated = True
+
+                    MsgBox(My.Resources.test_Message4, MsgBoxStyle.Information)
+                    ' This close is not blocked by FormClosing, which cancels only when the MDI parent
+                    ' is closing.
+                    Me.Close()
+                Else
+                    '編集上書き保存（DataデータテーブルでGlobalID=患者GlobalIDかつTestID=CurrentData.TestIDのデータを上書く）
+                    RsData.Open("[data] where [GlobalID]='" & Replace(CurrentPatient.GlobalID, "'", "''") & "' and [Test_ID]='" & Replace(CurrentData.TestID, "'", "''") & "'", DB_Torveno, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+
+                    'TestIDは検査開始日時
+                    Dim PK_TestID As Date = Now
+
+                    ' These fields act on the single row matched by GlobalID and Test_ID. Quotes in
+                    ' both values are doubled in the filter. GlobalID and Test_ID are not assigned
+                    ' here, so the row keeps its keys.
+                    RsData.Fields("TestDate").Value = TextBox_Test02.Text
+                    RsData.Fields("Test_hand").Value = ComboBox_Test01.SelectedIndex
+                    RsData.Fields("Test_Side").Value = ComboBox_Test04.SelectedIndex
+                    RsData.Fields("Dominant").Value = CurrentPatient.Dominant
+                    RsData.Fields("month").Value = TextBox2.Text ''検査から術後の月数
+                    RsData.Fields("Test_Person").Value = TextBox_Test03.Text
+
+                    'VASはデータベースに無し
+                    RsData.Fields("SMS_01").Value = ComboBox_Semes01.SelectedIndex
+                    RsData.Fields("SMS_02").Value = ComboBox_Semes02.SelectedIndex
+                    RsData.Fields("SMS_03").Value = ComboBox_Semes03.SelectedIndex
+                    RsData.Fields("SMS_04").Value = ComboBox_Semes04.SelectedIndex
+                    RsData.Fields("SMS_05").Value = ComboBox_Semes05.SelectedIndex
+                    RsData.Fields("SMS_06").Value = ComboBox_Semes06.SelectedIndex
+                    RsData.Fields("S2PD_01").Value = ComboBox_S2PD01.SelectedIndex
+                    RsData.Fields("S2PD_02").Value = ComboBox_S2PD02.SelectedIndex
+                    RsData.Fields("STI_01").Value = CheckBox1.Checked
+                    RsData.Fields("STI_02").Value = CheckBox2.Checked
+                    RsData.Fields("STI_03").Value = CheckBox3.Checked
+                    RsData.Fields("STI_04").Value = CheckBox4.Checked
+                    RsData.Fields("STI_05").Value = CheckBox5.Checked
+                    RsData.Fields("STI_06").Value = CheckBox6.Checked
+                    RsData.Fields("STI_07").Value = CheckBox7.Checked
+                    RsData.Fields("STI_08").Value = CheckBox8.Checked
+                    RsData.Fields("STI_09").Value = CheckBox9.Checked
+                    RsData.Fields("STI_10").Value = CheckBox10.Checked
+                    RsData.Fields("STI_11").Value = CheckBox11.Checked
+                    RsData.Fields("STI_12").Value = CheckBox12.Checked
+                    RsData.Fields("STI_13").Value = CheckBox13.Checked
+                    RsData.Fields("STI_14").Value = CheckBox14.Checked
+                    RsData.Fields("STI_15").Value = CheckBox15.Checked
+                    RsData.Fields("STI_16").Value = CheckBox16.Checked
+                    RsData.Fields("STI_17").Value = CheckBox17.Checked
+                    RsData.Fields("STI_18").Value = CheckBox18.Checked
+                    RsData.Fields("STI_20").Value = CheckBox20.Checked
+                    RsData.Fields("STI_21").Value = CheckBox21.Checked
+                    RsData.Fields("STI_22").Value = CheckBox22.Checked
+                    RsData.Fields("STI_23").Value = CheckBox23.Checked
+                    RsData.Fields("STI_24").Value = CheckBox24.Checked
+                    RsData.Fields("STI_25").Value = CheckBox25.Checked
+                    RsData.Fields("STI_26").Value = CheckBox26.Checked
+                    RsData.Fields("STI_27").Value = CheckBox27.Checked
+                    RsData.Fields("STI_28").Value = CheckBox28.Checked
+                    RsData.Fields("STI_29").Value = CheckBox29.Checked
+                    RsData.Fields("STI_30").Value = CheckBox30.Checked
+                    RsData.Fields("STI_31").Value = CheckBox31.Checked
+                    RsData.Fields("STI_32").Value = CheckBox32.Checked
+                    RsData.Fields("STI_33").Value = CheckBox33.Checked
+                    RsData.Fields("STI_34").Value = CheckBox34.Checked
+                    RsData.Fields("STI_35").Value = CheckBox35.Checked
+                    RsData.Fields("STI_36").Value = CheckBox36.Checked
+                    RsData.Fields("STI_37").Value = CheckBox37.Checked
+                    RsData.Fields("SLM_01").Value = ComboBox_solo01.SelectedIndex
+                    RsData.Fields("SLM_02").Value = ComboBox_solo02.SelectedIndex
+                    RsData.Fields("SLM_03").Value = ComboBox_solo03.SelectedIndex
+                    RsData.Fields("MMT_01").Value = ComboBox_MMT01.SelectedIndex
+                    RsData.Fields("MMT_02").Value = ComboBox_MMT02.SelectedIndex
+                    RsData.Fields("MMT_03").Value = ComboBox_MMT03.SelectedIndex
+                    RsData.Fields("MMT_04").Value = ComboBox_MMT04.SelectedIndex
+                    ' An empty grip box leaves the stored value as it was, so an edit cannot clear a
+                    ' grip value by emptying the box.
+                    If Not ComboBox_Jamar01.Text = "" Then RsData.Fields("JMR_01").Value = CStr(CInt(ComboBox_Jamar01.Text))
+                    If Not ComboBox_Jamar02.Text = "" Then RsData.Fields("JMR_02").Value = CStr(CInt(ComboBox_Jamar02.Text))
+                    If Not ComboBox_Jamar03.Text = "" Then RsData.Fields("JMR_03").Value = CStr(CInt(ComboBox_Jamar03.Text))
+                    If Not ComboBox_Jamar04.Text = "" Then RsData.Fields("JMR_04").Value = CStr(CInt(ComboBox_Jamar04.Text))
+                    If Not ComboBox_Jamar05.Text = "" Then RsData.Fields("JMR_05").Value = CStr(CInt(ComboBox_Jamar05.Text))
+                    If Not ComboBox_Jamar06.Text = "" Then RsData.Fields("JMR_06").Value = CStr(CInt(ComboBox_Jamar06.Text))
+                    RsData.Fields("Itami_01").Value = ComboBox_Itami01.SelectedIndex
+                    RsData.Fields("Itami_02").Value = ComboBox_Itami02.SelectedIndex
+
+                    '2008.11.26
+                    If AVIRecodeOK Then
+                        RsData.Fields("AVIFileName").Value = TestAVIFileName    'ファイル名格納
+                        RsData.Fields("AVISaveTime").Value = SaveTime           'action時間格納
+                    End If
+
+                    RsData.Update()
+                    RsData.Close()
+
+                    Updated = True
+
+                    MsgBox(My.Resources.test_Message4, MsgBoxStyle.Information)
+
+                    Me.Close()
                 End If
-
-                ' Close releases the recordset so the next save can call Open on it again.
-                RsData.Update()
-                RsData.Close()
-
-                ' This is set only after Update has succeeded.
-                Updated = True
-
-                MsgBox(My.Resources.test_Message4, MsgBoxStyle.Information)
-                ' This close is not blocked by FormClosing, which cancels only when the MDI parent
-                ' is closing.
-                Me.Close()
-            Else
-                '編集上書き保存（DataデータテーブルでGlobalID=患者GlobalIDかつTestID=CurrentData.TestIDのデータを上書く）
-                RsData.Open("[data] where [GlobalID]='" & Replace(CurrentPatient.GlobalID, "'", "''") & "' and [Test_ID]='" & Replace(CurrentData.TestID, "'", "''") & "'", DB_Torveno, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-
-                'TestIDは検査開始日時
-                Dim PK_TestID As Date = Now
-
-                ' These fields act on the single row matched by GlobalID and Test_ID. Quotes in
-                ' both values are doubled in the filter. GlobalID and Test_ID are not assigned
-                ' here, so the row keeps its keys.
-                RsData.Fields("TestDate").Value = TextBox_Test02.Text
-                RsData.Fields("Test_hand").Value = ComboBox_Test01.SelectedIndex
-                RsData.Fields("Test_Side").Value = ComboBox_Test04.SelectedIndex
-                RsData.Fields("Dominant").Value = CurrentPatient.Dominant
-                RsData.Fields("month").Value = TextBox2.Text ''検査から術後の月数
-                RsData.Fields("Test_Person").Value = TextBox_Test03.Text
-
-                'VASはデータベースに無し
-                RsData.Fields("SMS_01").Value = ComboBox_Semes01.SelectedIndex
-                RsData.Fields("SMS_02").Value = ComboBox_Semes02.SelectedIndex
-                RsData.Fields("SMS_03").Value = ComboBox_Semes03.SelectedIndex
-                RsData.Fields("SMS_04").Value = ComboBox_Semes04.SelectedIndex
-                RsData.Fields("SMS_05").Value = ComboBox_Semes05.SelectedIndex
-                RsData.Fields("SMS_06").Value = ComboBox_Semes06.SelectedIndex
-                RsData.Fields("S2PD_01").Value = ComboBox_S2PD01.SelectedIndex
-                RsData.Fields("S2PD_02").Value = ComboBox_S2PD02.SelectedIndex
-                RsData.Fields("STI_01").Value = CheckBox1.Checked
-                RsData.Fields("STI_02").Value = CheckBox2.Checked
-                RsData.Fields("STI_03").Value = CheckBox3.Checked
-                RsData.Fields("STI_04").Value = CheckBox4.Checked
-                RsData.Fields("STI_05").Value = CheckBox5.Checked
-                RsData.Fields("STI_06").Value = CheckBox6.Checked
-                RsData.Fields("STI_07").Value = CheckBox7.Checked
-                RsData.Fields("STI_08").Value = CheckBox8.Checked
-                RsData.Fields("STI_09").Value = CheckBox9.Checked
-                RsData.Fields("STI_10").Value = CheckBox10.Checked
-                RsData.Fields("STI_11").Value = CheckBox11.Checked
-                RsData.Fields("STI_12").Value = CheckBox12.Checked
-                RsData.Fields("STI_13").Value = CheckBox13.Checked
-                RsData.Fields("STI_14").Value = CheckBox14.Checked
-                RsData.Fields("STI_15").Value = CheckBox15.Checked
-                RsData.Fields("STI_16").Value = CheckBox16.Checked
-                RsData.Fields("STI_17").Value = CheckBox17.Checked
-                RsData.Fields("STI_18").Value = CheckBox18.Checked
-                RsData.Fields("STI_20").Value = CheckBox20.Checked
-                RsData.Fields("STI_21").Value = CheckBox21.Checked
-                RsData.Fields("STI_22").Value = CheckBox22.Checked
-                RsData.Fields("STI_23").Value = CheckBox23.Checked
-                RsData.Fields("STI_24").Value = CheckBox24.Checked
-                RsData.Fields("STI_25").Value = CheckBox25.Checked
-                RsData.Fields("STI_26").Value = CheckBox26.Checked
-                RsData.Fields("STI_27").Value = CheckBox27.Checked
-                RsData.Fields("STI_28").Value = CheckBox28.Checked
-                RsData.Fields("STI_29").Value = CheckBox29.Checked
-                RsData.Fields("STI_30").Value = CheckBox30.Checked
-                RsData.Fields("STI_31").Value = CheckBox31.Checked
-                RsData.Fields("STI_32").Value = CheckBox32.Checked
-                RsData.Fields("STI_33").Value = CheckBox33.Checked
-                RsData.Fields("STI_34").Value = CheckBox34.Checked
-                RsData.Fields("STI_35").Value = CheckBox35.Checked
-                RsData.Fields("STI_36").Value = CheckBox36.Checked
-                RsData.Fields("STI_37").Value = CheckBox37.Checked
-                RsData.Fields("SLM_01").Value = ComboBox_solo01.SelectedIndex
-                RsData.Fields("SLM_02").Value = ComboBox_solo02.SelectedIndex
-                RsData.Fields("SLM_03").Value = ComboBox_solo03.SelectedIndex
-                RsData.Fields("MMT_01").Value = ComboBox_MMT01.SelectedIndex
-                RsData.Fields("MMT_02").Value = ComboBox_MMT02.SelectedIndex
-                RsData.Fields("MMT_03").Value = ComboBox_MMT03.SelectedIndex
-                RsData.Fields("MMT_04").Value = ComboBox_MMT04.SelectedIndex
-                ' An empty grip box leaves the stored value as it was, so an edit cannot clear a
-                ' grip value by emptying the box.
-                If Not ComboBox_Jamar01.Text = "" Then RsData.Fields("JMR_01").Value = CStr(CInt(ComboBox_Jamar01.Text))
-                If Not ComboBox_Jamar02.Text = "" Then RsData.Fields("JMR_02").Value = CStr(CInt(ComboBox_Jamar02.Text))
-                If Not ComboBox_Jamar03.Text = "" Then RsData.Fields("JMR_03").Value = CStr(CInt(ComboBox_Jamar03.Text))
-                If Not ComboBox_Jamar04.Text = "" Then RsData.Fields("JMR_04").Value = CStr(CInt(ComboBox_Jamar04.Text))
-                If Not ComboBox_Jamar05.Text = "" Then RsData.Fields("JMR_05").Value = CStr(CInt(ComboBox_Jamar05.Text))
-                If Not ComboBox_Jamar06.Text = "" Then RsData.Fields("JMR_06").Value = CStr(CInt(ComboBox_Jamar06.Text))
-                RsData.Fields("Itami_01").Value = ComboBox_Itami01.SelectedIndex
-                RsData.Fields("Itami_02").Value = ComboBox_Itami02.SelectedIndex
-
-                '2008.11.26
-                If AVIRecodeOK Then
-                    RsData.Fields("AVIFileName").Value = TestAVIFileName    'ファイル名格納
-                    RsData.Fields("AVISaveTime").Value = SaveTime           'action時間格納
+            Finally
+                ' A failed save leaves the recordset open with its pending edits. They are dropped
+                ' and the recordset closed, so the next save can open it again.
+                If RsData.State <> ObjectStateEnum.adStateClosed Then
+                    If RsData.EditMode <> EditModeEnum.adEditNone Then RsData.CancelUpdate()
+                    RsData.Close()
                 End If
-
-                RsData.Update()
-                RsData.Close()
-
-                Updated = True
-
-                MsgBox(My.Resources.test_Message4, MsgBoxStyle.Information)
-
-                Me.Close()
-            End If
+            End Try
         Else
             ' Nothing is saved and the form stays open.
             MsgBox(My.Resources.test_Message5, MsgBoxStyle.Critical)

@@ -122,10 +122,9 @@ Partial Public Class Form_Test
                 Me.TextBox3.Visible = True
                 Me.Label1.Visible = True
                 Me.Timer1.Enabled = True
+                Me.Button_Close.Enabled = False
+                Me.Button_STEP.Enabled = False
             End If
-
-            Me.Button_Close.Enabled = False
-            Me.Button_STEP.Enabled = False
 
         End If
 
@@ -197,8 +196,9 @@ Partial Public Class Form_Test
 
                         Dim Compression As New Mitov.VideoLab.DSVideoCompressionItem
                         ' INI_Encorder is used as an index into the compressor list and must fall
-                        ' inside it.
+                        ' inside it. The compression of an earlier opening is replaced.
                         Compression.Compressor = CompressorList.Item(Torveno_INI.INI_Encorder)
+                        Me.DsVideoLogger1.VideoCompression.Compressions.Clear()
                         Me.DsVideoLogger1.VideoCompression.Compressions.Add(Compression)
                         Me.DsVideoLogger1.VideoCompression.Enabled = True
 
@@ -295,11 +295,10 @@ Partial Public Class Form_Test
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If mCapture = True Then
             tsTime = System.DateTime.Now.Subtract(myTime.timeStart)
-            ' TimeSpan.Minutes holds only the minute part, so during the second minute 60 is added
-            ' back to the seconds. For example, 1 min 5 s 870 ms shows as "65.8", because 870 /
-            ' 100 rounds down to 8 tenths.
-            If tsTime.Minutes = 1 Then
-                Me.TextBox3.Text = Format(tsTime.Seconds + 60, "00") & "." & Format(Int(tsTime.Milliseconds / 100), "0")
+            ' From the first whole minute on, the whole elapsed seconds are shown. For example,
+            ' 2 min 5 s 870 ms shows as "125.8", because 870 / 100 rounds down to 8 tenths.
+            If tsTime.TotalMinutes >= 1 Then
+                Me.TextBox3.Text = Format(Int(tsTime.TotalSeconds), "00") & "." & Format(Int(tsTime.Milliseconds / 100), "0")
             Else
                 Me.TextBox3.Text = Format(tsTime.Seconds, "00") & "." & Format(Int(tsTime.Milliseconds / 100), "0")
             End If

@@ -23,6 +23,11 @@ Public Class CameraTests
             Assert.Equal({"RGB24 : 320 x 240", "RGB24 : 640 x 480", "YUY2 : 1280 x 720", "[x]"}, Items(fc.ComboBox_Format1))
             Assert.Equal(1, fc.ComboBox_Format1.SelectedIndex)
             Assert.Equal({"Virtual MJPEG Compressor", "Virtual PNG Compressor", "[x]Virtual Legacy Codec"}, Items(fc.ComboBox_Encorder))
+            ' Choosing the camera again takes its earlier filter out of the capture graph.
+            fc.ComboBox_Camera1.SelectedIndex = -1
+            fc.ComboBox_Camera1.SelectedIndex = 0
+            Dim graph As Object = fc.gCam.gGrpInfo.Graph
+            Assert.Equal(1, CType(graph.GetType().GetField("Filters").GetValue(graph), Collections.ICollection).Count)
             Assert.Equal({FenveVik.My.Resources.Config_Format_SelectError}, UI.Answering(Sub() fc.ComboBox_Format1.SelectedIndex = 3))
             Assert.Equal(-1, fc.ComboBox_Format1.SelectedIndex)
             fc.ComboBox_Format1.SelectedIndex = 0
@@ -38,6 +43,20 @@ Public Class CameraTests
             Assert.Equal({Camera, "Capture", "RGB24 : 320 x 240", "Virtual PNG Compressor"},
                          {Torveno_INI.INI_Device_Str, Torveno_INI.INI_Output_Str, Torveno_INI.INI_Format_Str, Torveno_INI.INI_Encorder_Str})
             Assert.Equal(New Size(320, 240), Torveno_INI.INI_PIC_SIZE)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CameraSettings_StoredCameraNoLongerListed_OpenWithTheListedOne()
+        Using root As New DataRoot()
+            root.Setting("UseCamera", "1")
+            root.Setting("Device", "2")
+            Dim main As Form_Main = UI.Start()
+
+            Dim fc As Form_Config = UI.Open(Of Form_Config)(main, main.Btn_Config)
+
+            Assert.Equal({Camera}, Items(fc.ComboBox_Camera1))
+            Assert.Equal(0, fc.ComboBox_Camera1.SelectedIndex)
         End Using
     End Sub
 
@@ -100,12 +119,17 @@ Public Class CameraTests
             ft.Button4.PerformClick()
             Assert.True(ft.Button5.Visible)
             ft.Button5.PerformClick()
+            ' The recording began two minutes ago: its time counts every whole minute.
+            Dim clock As Reflection.FieldInfo = GetType(Form_Test).GetField("myTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim started As sTime = CType(clock.GetValue(ft), sTime)
+            started.timeStart = Now.AddMinutes(-2)
+            clock.SetValue(ft, started)
             UI.Pump(700)
             ft.Button5.PerformClick()
             Assert.True(ft.AVIRecodeOK)
             Assert.True(File.Exists(ft.TestAVIFileName))
             Assert.EndsWith("_01.avi", ft.TestAVIFileName)
-            Assert.True(ft.SaveTime > 0)
+            Assert.InRange(ft.SaveTime, 120, 130)
             Assert.True(ft.Button3.Visible)
             ft.Button3.PerformClick()
             Assert.True(ft.TrackBar1.Maximum > 1)
@@ -151,9 +175,10 @@ Public Class CameraTests
             Assert.Equal({FenveVik.My.Resources.Main_Message4}, UI.Answering(Sub() UI.Raise(main.ResultView, "OnDoubleClick")))
 
             main.ResultView.Items(1).Selected = True
-            Dim frames As Integer, playing As Integer, paused As Integer, resumed As Boolean, sought As Long
+            Dim frames As Integer, playing As Integer, paused As Integer, resumed As Boolean, sought As Long, saveTime As Double
             UI.WithModal(Of Form_Camera)(Sub() UI.Raise(main.ResultView, "OnDoubleClick"),
                                         Sub(cam)
+                                            saveTime = cam.SaveTime
                                             frames = cam.TrackBar1.Maximum
                                             playing = UI.PositionsShown(cam.TrackBar1)
                                             cam.Button1.PerformClick()
@@ -166,6 +191,7 @@ Public Class CameraTests
                                             sought = cam.DsVideoPlayer1.CurrentFrame
                                         End Sub)
 
+            Assert.Equal(1.5, saveTime)
             Assert.True(frames > 1)
             Assert.True(playing > 1)
             Assert.False(resumed)

@@ -16,6 +16,11 @@ Public Class StartTests
 
             main.Button_Close.PerformClick()
             Assert.Empty(Application.OpenForms.OfType(Of Form_MDI)())
+            Using splash As New Form_SplashScreen()
+                splash.Show()
+                Dim v As Version = FenveVik.My.Application.Info.Version
+                Assert.Equal("Version " & v.Major & "." & v.Minor.ToString("00"), splash.Version.Text)
+            End Using
         End Using
     End Sub
 

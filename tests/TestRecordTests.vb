@@ -110,6 +110,24 @@ Public Class TestRecordTests
     End Sub
 
     <Fact>
+    Public Sub ReEnter_SaveRefusedByTheDatabase_LeavesTheNextSaveWorking()
+        Using root As New DataRoot()
+            root.AddPatient("P-001", "Sato", #2026-01-10#)
+            root.AddTest("G-P-001", "T1", "2026/04/10", 3)
+            Dim main As Form_Main = UI.Start()
+            Dim ft As Form_Test = UI.Open(Of Form_Test)(main, main.Button_DataReNew)
+            root.Sql("DELETE FROM data")
+
+            Assert.NotNull(Record.Exception(Sub() ft.Button_STEP.PerformClick()))
+
+            root.AddTest("G-P-001", "T1", "2026/04/10", 3)
+            ft.ComboBox_Semes05.SelectedIndex = 3
+            Assert.Equal({FenveVik.My.Resources.test_Message4}, UI.Answering(Sub() ft.Button_STEP.PerformClick()))
+            Assert.Equal(3L, root.Rows("SELECT SMS_05 FROM data").Single()(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Delete_RemovesTheSelectedTestAndItsVideo()
         Using root As New DataRoot()
             root.AddPatient("P-001", "Sato", #2026-01-10#)
@@ -175,6 +193,7 @@ Public Class TestRecordTests
             root.AddTest("G-P-001", "T1", "2026/04/10", 3)
             root.AddTest("G-P-001", "T2", "2026/05/10", 4, side:=2)
             root.AddTest("G-P-002", "T3", "2026/05/10", 3, hand:=1, side:=1)
+            root.Sql("UPDATE Patient SET Disease = @p0 WHERE PatientID = 'P-002'", "Radius ""distal"", left")
             Dim main As Form_Main = UI.Start()
             Dim csv As String = Path.Combine(root.Root, "out.csv")
 
@@ -189,7 +208,27 @@ Public Class TestRecordTests
                             r & "1.00," & r & "1.00," & r & "0.00,1.00," & r & "1.00,1.00,1.00,1.00", lines(1))
             Assert.Contains("," & r & "0.75 " & l & "0.75," & r & "1 " & l & "1,1.00," & r & "2.75 " & l & "2.75,", lines(2))
             Assert.StartsWith("P-002,Ito," & FenveVik.My.Resources.Gender1 & ",", lines(3))
+            Assert.Contains(",""Radius """"distal"""", left"",Nerve injury,", lines(3))
             Assert.Contains(",2026/05/10," & FenveVik.My.Resources.Hand1 & ",3," & l & "0.75,", lines(3))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Export_ReadFailure_IsShownAndTheNextExportWorks()
+        Using root As New DataRoot()
+            root.AddPatient("P-001", "Sato", #2026-01-10#)
+            root.AddTest("G-P-001", "T1", "2026/04/10", 3)
+            Dim main As Form_Main = UI.Start()
+            Dim csv As String = Path.Combine(root.Root, "out.csv")
+            root.Sql("UPDATE data SET Test_hand = NULL")
+
+            Dim shown As List(Of String) = UI.Answering(Sub() UI.ChoosingFile(main.SaveFileDialog1, csv, Sub() main.Button_Extport.PerformClick()))
+
+            Assert.Single(shown)
+            root.Sql("UPDATE data SET Test_hand = 0")
+            Dim again As String = Path.Combine(root.Root, "again.csv")
+            UI.ChoosingFile(main.SaveFileDialog1, again, Sub() main.Button_Extport.PerformClick())
+            Assert.Equal(2, File.ReadAllLines(again, Text.Encoding.GetEncoding("Shift-JIS")).Length)
         End Using
     End Sub
 End Class

@@ -3,7 +3,8 @@
 ' file, and a recordset source such as "[data] where ... order by [id]" is read as
 ' "SELECT * FROM " + source. It keeps ADO's rules for what the program calls: field names are
 ' case-insensitive, a value is stored as its column's declared type, pending edits are saved by
-' Update or when the cursor moves off the row, and Delete removes the current row at once.
+' Update or when the cursor moves off the row and dropped by CancelUpdate, and Delete removes the
+' current row at once.
 Imports System.Collections.Generic
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
@@ -22,6 +23,17 @@ Public Enum LockTypeEnum
     adLockPessimistic = 2
     adLockOptimistic = 3
     adLockBatchOptimistic = 4
+End Enum
+
+Public Enum ObjectStateEnum
+    adStateClosed = 0
+    adStateOpen = 1
+End Enum
+
+Public Enum EditModeEnum
+    adEditNone = 0
+    adEditInProgress = 1
+    adEditAdd = 2
 End Enum
 
 Public Class Connection
@@ -88,6 +100,7 @@ Public Class Recordset
     Private mEdited As Dictionary(Of Integer, Object)
     Private mAdding As Boolean
     Private mIsOpen As Boolean
+    Private mOriginal As Object()
 
     Public ReadOnly Property Fields As Fields
         Get
@@ -134,6 +147,31 @@ Public Class Recordset
         mEdited = Nothing
         mAdding = False
         mIsOpen = True
+    End Sub
+
+    Public ReadOnly Property State As ObjectStateEnum
+        Get
+            Return If(mIsOpen, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+        End Get
+    End Property
+
+    Public ReadOnly Property EditMode As EditModeEnum
+        Get
+            If mAdding Then Return EditModeEnum.adEditAdd
+            Return If(mEdited Is Nothing, EditModeEnum.adEditNone, EditModeEnum.adEditInProgress)
+        End Get
+    End Property
+
+    ''' <summary>Drops the pending edits: a row being added goes, an edited row gets its values back.</summary>
+    Public Sub CancelUpdate()
+        If mAdding Then
+            mRows.RemoveAt(mPos)
+            mRowIds.RemoveAt(mPos)
+            mAdding = False
+        ElseIf mEdited IsNot Nothing Then
+            mRows(mPos) = mOriginal
+        End If
+        mEdited = Nothing
     End Sub
 
     Public ReadOnly Property EOF As Boolean
@@ -200,8 +238,11 @@ Public Class Recordset
     Friend Sub SetValue(i As Integer, v As Object)
         CheckRow()
         Dim stored As Object = ToColumnType(v, mTypes(i))
+        If mEdited Is Nothing Then
+            mOriginal = CType(mRows(mPos).Clone(), Object())
+            mEdited = New Dictionary(Of Integer, Object)
+        End If
         mRows(mPos)(i) = stored
-        If mEdited Is Nothing Then mEdited = New Dictionary(Of Integer, Object)
         mEdited(i) = stored
     End Sub
 
