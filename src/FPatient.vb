@@ -191,12 +191,8 @@ Public Class FPatient
                 End If
             End If
         Finally
-            ' A failed save leaves the recordset open with its pending edits. They are dropped and
-            ' the recordset closed, so the next save can open it again.
-            If RsPatient2.State <> ADODB.ObjectStateEnum.adStateClosed Then
-                If RsPatient2.EditMode <> ADODB.EditModeEnum.adEditNone Then RsPatient2.CancelUpdate()
-                RsPatient2.Close()
-            End If
+            ' A failed save leaves the recordset open with its pending edits.
+            ReleaseRecordset(RsPatient2)
         End Try
     End Sub
 

@@ -1485,8 +1485,8 @@ Public Class Form_Main
             ' The writer is closed on both paths, so the file is released even when reading the
             ' database throws. The recordsets left open are closed and the failure is shown.
             TextFile.Close()
-            If RsData.State <> ADODB.ObjectStateEnum.adStateClosed Then RsData.Close()
-            If RsPatient.State <> ADODB.ObjectStateEnum.adStateClosed Then RsPatient.Close()
+            ReleaseRecordset(RsData)
+            ReleaseRecordset(RsPatient)
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub

@@ -135,7 +135,7 @@ Partial Public Class Form_Test
                     .Close()
                 Finally
                     ' A row that cannot be shown still releases the recordset.
-                    If .State <> ADODB.ObjectStateEnum.adStateClosed Then .Close()
+                    ReleaseRecordset(RsData)
                 End Try
             End With
         End If

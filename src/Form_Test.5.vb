@@ -227,12 +227,8 @@ Partial Public Class Form_Test
                     Me.Close()
                 End If
             Finally
-                ' A failed save leaves the recordset open with its pending edits. They are dropped
-                ' and the recordset closed, so the next save can open it again.
-                If RsData.State <> ObjectStateEnum.adStateClosed Then
-                    If RsData.EditMode <> EditModeEnum.adEditNone Then RsData.CancelUpdate()
-                    RsData.Close()
-                End If
+                ' A failed save leaves the recordset open with its pending edits.
+                ReleaseRecordset(RsData)
             End Try
         Else
             ' Nothing is saved and the form stays open.

@@ -288,6 +288,17 @@ Module Module1
 
     End Function
 
+    ''' <summary>
+    ''' Closes a recordset that a failed read or save left open, dropping its pending edits first, so
+    ''' the next Open on it works. A closed recordset is left as it is.
+    ''' </summary>
+    Public Sub ReleaseRecordset(ByVal aRs As ADODB.Recordset)
+        If aRs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+            If aRs.EditMode <> ADODB.EditModeEnum.adEditNone Then aRs.CancelUpdate()
+            aRs.Close()
+        End If
+    End Sub
+
     ''****************************************
     Public Function GetOS() As Integer
         ' Returns 0 for NT major version 5 and for 6.0, and 1 for 6.1 to 6.x. Anything else,
