@@ -108,7 +108,7 @@ Partial Class FPatient
         Dim ThreadingQueue3 As Mitov.SignalLab.ThreadingQueue = New Mitov.SignalLab.ThreadingQueue()
         SinkPin6 = New OpenWire.Proxy.SinkPin()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.Btn_Config = New System.Windows.Forms.Button()
+        Me.Button_Cancel = New System.Windows.Forms.Button()
         Me.Button_Close = New System.Windows.Forms.Button()
         Me.Button_STEP = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -133,7 +133,7 @@ Partial Class FPatient
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.TextBox7 = New System.Windows.Forms.TextBox()
-        Me.Button_NewPatient = New System.Windows.Forms.Button()
+        Me.Button_Browse = New System.Windows.Forms.Button()
         Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog()
         Me.Patient_Pic = New System.Windows.Forms.PictureBox()
         Me.RectangleShape1 = New Microsoft.VisualBasic.PowerPacks.RectangleShape()
@@ -171,7 +171,7 @@ Partial Class FPatient
         '
         'Panel1
         '
-        Me.Panel1.Controls.Add(Me.Btn_Config)
+        Me.Panel1.Controls.Add(Me.Button_Cancel)
         Me.Panel1.Controls.Add(Me.Button_Close)
         Me.Panel1.Controls.Add(Me.Button_STEP)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -180,18 +180,18 @@ Partial Class FPatient
         Me.Panel1.Size = New System.Drawing.Size(987, 35)
         Me.Panel1.TabIndex = 33
         '
-        'Btn_Config
+        'Button_Cancel
         '
-        Me.Btn_Config.BackColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(152, Byte), Integer))
-        Me.Btn_Config.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Btn_Config.ForeColor = System.Drawing.Color.White
-        Me.Btn_Config.Location = New System.Drawing.Point(440, 0)
-        Me.Btn_Config.Name = "Btn_Config"
-        Me.Btn_Config.Size = New System.Drawing.Size(150, 35)
-        Me.Btn_Config.TabIndex = 67
-        Me.Btn_Config.Text = "キャンセル"
-        Me.Btn_Config.UseVisualStyleBackColor = False
-        Me.Btn_Config.Visible = False
+        Me.Button_Cancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(152, Byte), Integer))
+        Me.Button_Cancel.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button_Cancel.ForeColor = System.Drawing.Color.White
+        Me.Button_Cancel.Location = New System.Drawing.Point(440, 0)
+        Me.Button_Cancel.Name = "Button_Cancel"
+        Me.Button_Cancel.Size = New System.Drawing.Size(150, 35)
+        Me.Button_Cancel.TabIndex = 67
+        Me.Button_Cancel.Text = "キャンセル"
+        Me.Button_Cancel.UseVisualStyleBackColor = False
+        Me.Button_Cancel.Visible = False
         '
         'Button_Close
         '
@@ -451,18 +451,18 @@ Partial Class FPatient
         Me.TextBox7.Size = New System.Drawing.Size(280, 22)
         Me.TextBox7.TabIndex = 62
         '
-        'Button_NewPatient
+        'Button_Browse
         '
-        Me.Button_NewPatient.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(110, Byte), Integer), CType(CType(165, Byte), Integer))
-        Me.Button_NewPatient.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button_NewPatient.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 10.0!)
-        Me.Button_NewPatient.ForeColor = System.Drawing.Color.White
-        Me.Button_NewPatient.Location = New System.Drawing.Point(214, 616)
-        Me.Button_NewPatient.Name = "Button_NewPatient"
-        Me.Button_NewPatient.Size = New System.Drawing.Size(127, 39)
-        Me.Button_NewPatient.TabIndex = 63
-        Me.Button_NewPatient.Text = "参照"
-        Me.Button_NewPatient.UseVisualStyleBackColor = False
+        Me.Button_Browse.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(110, Byte), Integer), CType(CType(165, Byte), Integer))
+        Me.Button_Browse.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button_Browse.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 10.0!)
+        Me.Button_Browse.ForeColor = System.Drawing.Color.White
+        Me.Button_Browse.Location = New System.Drawing.Point(214, 616)
+        Me.Button_Browse.Name = "Button_Browse"
+        Me.Button_Browse.Size = New System.Drawing.Size(127, 39)
+        Me.Button_Browse.TabIndex = 63
+        Me.Button_Browse.Text = "参照"
+        Me.Button_Browse.UseVisualStyleBackColor = False
         '
         'OpenFileDialog
         '
@@ -808,7 +808,7 @@ Partial Class FPatient
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Patient_Pic)
-        Me.Controls.Add(Me.Button_NewPatient)
+        Me.Controls.Add(Me.Button_Browse)
         Me.Controls.Add(Me.TextBox7)
         Me.Controls.Add(Me.TextBox6)
         Me.Controls.Add(Me.TextBox5)
@@ -848,7 +848,7 @@ Partial Class FPatient
 
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents Btn_Config As System.Windows.Forms.Button
+    Friend WithEvents Button_Cancel As System.Windows.Forms.Button
     Friend WithEvents Button_Close As System.Windows.Forms.Button
     Friend WithEvents Button_STEP As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -873,7 +873,7 @@ Partial Class FPatient
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents Button_NewPatient As System.Windows.Forms.Button
+    Friend WithEvents Button_Browse As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Patient_Pic As System.Windows.Forms.PictureBox
     Friend WithEvents RectangleShape1 As Microsoft.VisualBasic.PowerPacks.RectangleShape

@@ -30,12 +30,12 @@ Public Class FPatient
         Label10.Text = My.Resources.PatientListItem11                       '写真
         Label11.Text = My.Resources.FPatient_Text
         Label12.Text = My.Resources.FPatient_Title                            '被験者情報
-        Button_NewPatient.Text = My.Resources.FPatient_Button1                '参照
+        Button_Browse.Text = My.Resources.FPatient_Button1                '参照
         Button1.Text = My.Resources.FPatient_Button2                          'カメラで撮影 
         Button2.Text = My.Resources.FPatient_Button3                          '撮影
         Button3.Text = My.Resources.FPatient_Button4                          '終了
         Button_Close.Text = My.Resources.FPatient_Button5                     '終了
-        Btn_Config.Text = My.Resources.FPatient_Button6                       'キャンセル
+        Button_Cancel.Text = My.Resources.FPatient_Button6                       'キャンセル
         Button_STEP.Text = My.Resources.FPatient_Button7                      '保存
     End Sub
 
@@ -220,7 +220,7 @@ Public Class FPatient
         End If
     End Function
 
-    Private Sub Button_NewPatient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_NewPatient.Click                 '選択ボタン
+    Private Sub Button_NewPatient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Browse.Click                 '選択ボタン
 
         With OpenFileDialog
             ' FileName returns a full path, and that path is what gets saved. Filter index 1
@@ -243,7 +243,7 @@ Public Class FPatient
         End With
     End Sub
 
-    Private Sub Btn_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Config.Click
+    Private Sub Btn_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Cancel.Click
         Me.Close()
     End Sub
 
@@ -294,7 +294,7 @@ Public Class FPatient
                 ' Capture starts only after the pins are connected, so the first frames already
                 ' reach the preview and snapshot chain.
                 DsCapture1.Enabled = True
-                Button_NewPatient.Enabled = False
+                Button_Browse.Enabled = False
                 Button1.Enabled = False
 
                 Button2.Visible = True
@@ -337,7 +337,7 @@ Public Class FPatient
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         DsCapture1.Close(True)
-        Button_NewPatient.Enabled = True
+        Button_Browse.Enabled = True
         Button1.Enabled = True
         Button2.Visible = False
         Button3.Visible = False

@@ -29,13 +29,13 @@ Partial Class Form_Config
         Me.Button_Close = New System.Windows.Forms.Button()
         Me.Button_STEP = New System.Windows.Forms.Button()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.ComboBox_Gender = New System.Windows.Forms.ComboBox()
+        Me.ComboBox_Language = New System.Windows.Forms.ComboBox()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Button_NewPatient = New System.Windows.Forms.Button()
+        Me.Button_Browse = New System.Windows.Forms.Button()
         Me.CheckBox_Camera1 = New System.Windows.Forms.CheckBox()
         Me.Label_Output1 = New System.Windows.Forms.Label()
         Me.Label_Format1 = New System.Windows.Forms.Label()
@@ -126,15 +126,15 @@ Partial Class Form_Config
         Me.Label12.Text = "Config_Title"
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'ComboBox_Gender
+        'ComboBox_Language
         '
-        Me.ComboBox_Gender.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 11.25!)
-        Me.ComboBox_Gender.FormattingEnabled = True
-        Me.ComboBox_Gender.Items.AddRange(New Object() {"Japanese", "English"})
-        Me.ComboBox_Gender.Location = New System.Drawing.Point(202, 147)
-        Me.ComboBox_Gender.Name = "ComboBox_Gender"
-        Me.ComboBox_Gender.Size = New System.Drawing.Size(280, 23)
-        Me.ComboBox_Gender.TabIndex = 73
+        Me.ComboBox_Language.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 11.25!)
+        Me.ComboBox_Language.FormattingEnabled = True
+        Me.ComboBox_Language.Items.AddRange(New Object() {"Japanese", "English"})
+        Me.ComboBox_Language.Location = New System.Drawing.Point(202, 147)
+        Me.ComboBox_Language.Name = "ComboBox_Language"
+        Me.ComboBox_Language.Size = New System.Drawing.Size(280, 23)
+        Me.ComboBox_Language.TabIndex = 73
         '
         'TextBox2
         '
@@ -190,18 +190,18 @@ Partial Class Form_Config
         Me.Label1.Text = "施設名"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Button_NewPatient
+        'Button_Browse
         '
-        Me.Button_NewPatient.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(110, Byte), Integer), CType(CType(165, Byte), Integer))
-        Me.Button_NewPatient.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button_NewPatient.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 10.0!)
-        Me.Button_NewPatient.ForeColor = System.Drawing.Color.White
-        Me.Button_NewPatient.Location = New System.Drawing.Point(498, 118)
-        Me.Button_NewPatient.Name = "Button_NewPatient"
-        Me.Button_NewPatient.Size = New System.Drawing.Size(127, 24)
-        Me.Button_NewPatient.TabIndex = 74
-        Me.Button_NewPatient.Text = "参照"
-        Me.Button_NewPatient.UseVisualStyleBackColor = False
+        Me.Button_Browse.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(110, Byte), Integer), CType(CType(165, Byte), Integer))
+        Me.Button_Browse.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Button_Browse.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 10.0!)
+        Me.Button_Browse.ForeColor = System.Drawing.Color.White
+        Me.Button_Browse.Location = New System.Drawing.Point(498, 118)
+        Me.Button_Browse.Name = "Button_Browse"
+        Me.Button_Browse.Size = New System.Drawing.Size(127, 24)
+        Me.Button_Browse.TabIndex = 74
+        Me.Button_Browse.Text = "参照"
+        Me.Button_Browse.UseVisualStyleBackColor = False
         '
         'CheckBox_Camera1
         '
@@ -318,8 +318,8 @@ Partial Class Form_Config
         Me.Controls.Add(Me.ComboBox_Format1)
         Me.Controls.Add(Me.Label_Encoder)
         Me.Controls.Add(Me.ComboBox_Encorder)
-        Me.Controls.Add(Me.Button_NewPatient)
-        Me.Controls.Add(Me.ComboBox_Gender)
+        Me.Controls.Add(Me.Button_Browse)
+        Me.Controls.Add(Me.ComboBox_Language)
         Me.Controls.Add(Me.TextBox2)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.Label2)
@@ -343,13 +343,13 @@ Partial Class Form_Config
     Friend WithEvents Button_Close As System.Windows.Forms.Button
     Friend WithEvents Button_STEP As System.Windows.Forms.Button
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox_Gender As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_Language As System.Windows.Forms.ComboBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button_NewPatient As System.Windows.Forms.Button
+    Friend WithEvents Button_Browse As System.Windows.Forms.Button
     Friend WithEvents CheckBox_Camera1 As System.Windows.Forms.CheckBox
     Friend WithEvents Label_Output1 As System.Windows.Forms.Label
     Friend WithEvents Label_Format1 As System.Windows.Forms.Label

@@ -22,7 +22,7 @@ Public Class Form_Config
         Label_Output1.Text = My.Resources.Config_Text6
         Label_Format1.Text = My.Resources.Config_Text7
         Label_Encoder.Text = My.Resources.Config_Text8
-        Button_NewPatient.Text = My.Resources.Config_Button1
+        Button_Browse.Text = My.Resources.Config_Button1
         Button_Close.Text = My.Resources.Config_Button2
         Button_STEP.Text = My.Resources.Config_Button3
     End Sub
@@ -44,7 +44,7 @@ Public Class Form_Config
     Private Sub SetTextData()
 
         ' Index 0 is Japanese and 1 is English, matching the Select Case in Button_STEP_Click.
-        ComboBox_Gender.SelectedIndex = Torveno_INI.INI_Language
+        ComboBox_Language.SelectedIndex = Torveno_INI.INI_Language
         TextBox1.Text = Torveno_INI.INI_Facility
         TextBox2.Text = Torveno_INI.INI_DBName
 
@@ -148,8 +148,8 @@ Public Class Form_Config
         End If
 
         '言語が変わった
-        If Torveno_INI.INI_Language <> ComboBox_Gender.SelectedIndex Then
-            Torveno_INI.INI_Language = ComboBox_Gender.SelectedIndex
+        If Torveno_INI.INI_Language <> ComboBox_Language.SelectedIndex Then
+            Torveno_INI.INI_Language = ComboBox_Language.SelectedIndex
             MsgBox(My.Resources.Config_Message1 & vbNewLine & My.Resources.Config_Message11, MsgBoxStyle.Information, My.Resources.Config_MessageTitle)
             lres = True
             'CultureInfoの設定
@@ -198,7 +198,7 @@ Public Class Form_Config
 
     End Sub
 
-    Private Sub Button_NewPatient_Click(sender As System.Object, e As System.EventArgs) Handles Button_NewPatient.Click
+    Private Sub Button_NewPatient_Click(sender As System.Object, e As System.EventArgs) Handles Button_Browse.Click
         Dim path As String
         Dim flname As String
 

@@ -27,7 +27,7 @@ Public Class Form_Main
     '
     ' description : データを新規入力する場合
     '
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DataNew.Click
+    Private Sub Button_DataNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DataNew.Click
         '何も選択されていない場合
         If PatientView.Items.Count = 0 Then
             MsgBox(My.Resources.Main_Message7, MsgBoxStyle.Critical)
@@ -573,7 +573,7 @@ Public Class Form_Main
     '
     ' description : データを再入力する場合
     '
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DataReNew.Click
+    Private Sub Button_DataReNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DataReNew.Click
 
         '被験者の一覧と表示データを選択していないと使用できない
         If ResultView.Items.Count = 0 Then
@@ -1105,7 +1105,7 @@ Public Class Form_Main
     '
     ' description : データを削除する場合
     '
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DataDell.Click
+    Private Sub Button_DataDell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DataDell.Click
         Dim Fname As String
         'データが無かったらエラー
         If ResultView.Items.Count = 0 Then
@@ -1438,7 +1438,7 @@ Public Class Form_Main
     '
     ' description : Excel出力ボタンを押された時の処理
     '
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Extport.Click
+    Private Sub Button_Extport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Extport.Click
         Dim FileName As String
         FileName = ""
 
@@ -1598,7 +1598,7 @@ Public Class Form_Main
     End Function
 
     '　チェックボックス　データの取り込み
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Show_Report.Click
+    Private Sub Show_Report_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Show_Report.Click
 
 
         COMP_Report = True

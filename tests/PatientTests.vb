@@ -116,7 +116,7 @@ Public Class PatientTests
 
             main.PatientView.Items(1).Selected = True
             Dim fp As FPatient = UI.Open(Of FPatient)(main, main.Button_EditPatient)
-            UI.ChoosingFile(fp.OpenFileDialog, photo, Sub() fp.Button_NewPatient.PerformClick())
+            UI.ChoosingFile(fp.OpenFileDialog, photo, Sub() fp.Button_Browse.PerformClick())
             Assert.Equal(photo, fp.TextBox7.Text)
             Assert.Equal(New Size(40, 30), fp.Patient_Pic.Image.Size)
             UI.Answering(Sub() fp.Button_STEP.PerformClick())

@@ -46,7 +46,7 @@ Public Class SettingsTests
             Dim fc As Form_Config = OpenSettings(main)
             Dim other As String = Path.Combine(root.DataPath, "other.db")
             File.Copy(root.Database, other)
-            UI.ChoosingFile(fc.OpenFileDialog1, other, Sub() fc.Button_NewPatient.PerformClick())
+            UI.ChoosingFile(fc.OpenFileDialog1, other, Sub() fc.Button_Browse.PerformClick())
             Assert.Equal(other, fc.TextBox2.Text)
 
             Dim restart As Exception = Nothing
