@@ -684,16 +684,16 @@ Public Class Form_Main
                 ' Out_Side 0 charts only the right slot and 1 only the left. A score of -1 marks
                 ' the untested side, which SetGraph skips.
                 Select Case outData.Out_Side
-                    Case 0  ' 右
+                    Case ExamData.Test_Sub.ENUM_R  ' 右
                         ' Sum of Out_Undo and Out_Chikaku for that side plus Out_Itami_Ave, which
                         ' both sides share, rounded to two decimals. For example, 0.8 + 0.9 + 0.75
                         ' gives 2.45.
                         Score_On_Gragh_buff(DataCount - 2).Score = Format(outData.Out_Undo(1) + outData.Out_Chikaku(1) + outData.Out_Itami_Ave, "0.#0")
                         Score_On_Gragh_buff(DataCount - 1).Score = -1
-                    Case 1  ' 左
+                    Case ExamData.Test_Sub.ENUM_L  ' 左
                         Score_On_Gragh_buff(DataCount - 2).Score = -1
                         Score_On_Gragh_buff(DataCount - 1).Score = Format(outData.Out_Undo(2) + outData.Out_Chikaku(2) + outData.Out_Itami_Ave, "0.#0")
-                    Case 2  ' 両側
+                    Case ExamData.Test_Sub.ENUM_B  ' 両側
                         Score_On_Gragh_buff(DataCount - 2).Score = Format(outData.Out_Undo(1) + outData.Out_Chikaku(1) + outData.Out_Itami_Ave, "0.#0")
                         Score_On_Gragh_buff(DataCount - 1).Score = Format(outData.Out_Undo(2) + outData.Out_Chikaku(2) + outData.Out_Itami_Ave, "0.#0")
                 End Select
@@ -935,11 +935,11 @@ Public Class Form_Main
             Undou_Ave(2) = Format(((Semes_Ave(2) + S2PD_Ave(2) + Chikaku_Side_Num(2) + Solom_Ave(1))) / 4, "0.#0")
 
             Select Case CInt(RsData![Test_Side].Value)
-                Case 0
+                Case ExamData.Test_Sub.ENUM_R
                     Undo_Side_Num(1) = My.Resources.Test_Side1 & "=" & Undou_Ave(1)
-                Case 1
+                Case ExamData.Test_Sub.ENUM_L
                     Undo_Side_Num(1) = My.Resources.Test_Side2 & "=" & Undou_Ave(2)
-                Case 2
+                Case ExamData.Test_Sub.ENUM_B
                     Undo_Side_Num(1) = My.Resources.Test_Side1 & "=" & Undou_Ave(1) & vbCrLf & " " & My.Resources.Test_Side2 & "=" & Undou_Ave(2)
             End Select
             ResultView.Items(i).SubItems.Add(Undo_Side_Num(1))
@@ -967,9 +967,9 @@ Public Class Form_Main
             Else
                 ' 優位手によって、表示の２行目の計算を変える
                 Select Case CInt(RsData![Test_hand].Value)
-                    Case 0 '右手
+                    Case HAND.ENUM_KIKIUDE '右手
                         Grip_Ave_NoStr(1) = Format(Grip_Ave_NoStr(1) / Grip_Ave_NoStr(2), "0.#0")
-                    Case 1 '左手
+                    Case HAND.ENUM_HIDARITE '左手
                         Grip_Ave_NoStr(1) = Format(Grip_Ave_NoStr(2) / Grip_Ave_NoStr(1), "0.#0")
                 End Select
             End If
@@ -979,11 +979,11 @@ Public Class Form_Main
             Grip_Ave(2) = Format((MMT_Ave(2) + Grip_Ave_NoStr(1)) / 2, "0.#0")
 
             Select Case CInt(RsData![Test_Side].Value)
-                Case 0
+                Case ExamData.Test_Sub.ENUM_R
                     Grip_Str(1) = My.Resources.Test_Side1 & "=" & Grip_Ave(1)
-                Case 1
+                Case ExamData.Test_Sub.ENUM_L
                     Grip_Str(1) = My.Resources.Test_Side2 & "=" & Grip_Ave(2)
-                Case 2
+                Case ExamData.Test_Sub.ENUM_B
                     Grip_Str(1) = My.Resources.Test_Side1 & "=" & Grip_Ave(1) & vbCrLf & " " & My.Resources.Test_Side2 & "=" & Grip_Ave(2)
             End Select
             ResultView.Items(i).SubItems.Add(Grip_Str(1))
@@ -999,11 +999,11 @@ Public Class Form_Main
             Total_Ave(1) = Format((Undou_Ave(1) + Grip_Ave(1) + Itami_Ave(1)), "0.#0")
             Total_Ave(2) = Format((Undou_Ave(2) + Grip_Ave(2) + Itami_Ave(1)), "0.#0")
             Select Case CInt(RsData![Test_Side].Value)
-                Case 0
+                Case ExamData.Test_Sub.ENUM_R
                     Total_Str(1) = My.Resources.Test_Side1 & "=" & Total_Ave(1)
-                Case 1
+                Case ExamData.Test_Sub.ENUM_L
                     Total_Str(1) = My.Resources.Test_Side2 & "=" & Total_Ave(2)
-                Case 2
+                Case ExamData.Test_Sub.ENUM_B
                     Total_Str(1) = My.Resources.Test_Side1 & "=" & Total_Ave(1) & vbCrLf & " " & My.Resources.Test_Side2 & "=" & Total_Ave(2)
             End Select
 
@@ -1031,13 +1031,13 @@ Public Class Form_Main
             Score_On_Gragh(DataCount - 2).Test_Side = My.Resources.Test_Side1_Full
             Score_On_Gragh(DataCount - 1).Test_Side = My.Resources.Test_Side2_Full
             Select Case wkHand_Left_Right
-                Case 0
+                Case ExamData.Test_Sub.ENUM_R
                     Score_On_Gragh(DataCount - 2).Score = Format(Undou_Ave(1) + Grip_Ave(1) + Itami_Ave(1), "0.#0")
                     Score_On_Gragh(DataCount - 1).Score = -1
-                Case 1
+                Case ExamData.Test_Sub.ENUM_L
                     Score_On_Gragh(DataCount - 2).Score = -1
                     Score_On_Gragh(DataCount - 1).Score = Format(Undou_Ave(2) + Grip_Ave(2) + Itami_Ave(1), "0.#0")
-                Case 2
+                Case ExamData.Test_Sub.ENUM_B
                     Score_On_Gragh(DataCount - 2).Score = Format(Undou_Ave(1) + Grip_Ave(1) + Itami_Ave(1), "0.#0")
                     Score_On_Gragh(DataCount - 1).Score = Format(Undou_Ave(2) + Grip_Ave(2) + Itami_Ave(1), "0.#0")
             End Select

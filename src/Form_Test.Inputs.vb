@@ -72,11 +72,10 @@ Partial Public Class Form_Test
         ComboBox_Itami01.Enabled = True
         ComboBox_Itami02.Enabled = True
 
-        ' Index 0 and index 1 enable mirror-image sets. Index 0 turns on Semes01-03, S2PD01, MMT01
-        ' and CheckBox1-18, and index 1 turns on Semes04-06, S2PD02, MMT02-04 and CheckBox20-37.
-        ' Any other index, including -1, enables everything, so a new assessment type needs its
-        ' own branch here.
-        If ComboBox_Test04.SelectedIndex = 0 Then
+        ' The right and the left side enable mirror-image sets. Right turns on Semes01-03, S2PD01,
+        ' MMT01 and CheckBox1-18, and left turns on Semes04-06, S2PD02, MMT02-04 and CheckBox20-37.
+        ' Both sides, or no side (-1), enable everything.
+        If ComboBox_Test04.SelectedIndex = ExamData.Test_Sub.ENUM_R Then
             ComboBox_Semes01.Enabled = True
             ComboBox_Semes02.Enabled = True
             ComboBox_Semes03.Enabled = True
@@ -125,7 +124,7 @@ Partial Public Class Form_Test
             CheckBox27.Enabled = False
             CheckBox28.Enabled = False
             CheckBox37.Enabled = False
-        ElseIf ComboBox_Test04.SelectedIndex = 1 Then
+        ElseIf ComboBox_Test04.SelectedIndex = ExamData.Test_Sub.ENUM_L Then
             ComboBox_Semes01.Enabled = False
             ComboBox_Semes02.Enabled = False
             ComboBox_Semes03.Enabled = False
