@@ -376,11 +376,11 @@ Public Class Form_Config
 
     Private Sub CreateEncoderCombo()
         Try
-            Dim kaz As Integer = gCam.GetEncoderList()  ' First build the list of devices.
+            Dim cnt As Integer = gCam.GetEncoderList()  ' First build the list of encoders.
             Dim i As Integer
 
             ComboBox_Encorder.Items.Clear()     ' リストのクリア.
-            For i = 0 To kaz - 1
+            For i = 0 To cnt - 1
                 ' Encoders with an empty CLSID are prefixed "[x]" so the encoder handler refuses
                 ' them.
                 If gCam.fltlist(i).CLSID = "" Then

@@ -747,18 +747,18 @@ Public Class Form_Main
     ''' and 2*i+1 for the left side, and the pairs are moved together. The result goes into
     ''' Score_On_Gragh and the buffer is left in database order.
     ''' </summary>
-    Private Sub Sort_Score_On_Gragh(ByVal aDateCount As Integer)
+    Private Sub Sort_Score_On_Gragh(ByVal aDataCount As Integer)
         ' With no records nothing is sorted. SetGraph then draws no points, because its loop runs
         ' up to DataCount - 1.
-        If aDateCount = 0 Then
+        If aDataCount = 0 Then
             Exit Sub
         End If
         Dim i, j, m As Integer
         Dim n As Integer
 
         ' 月毎にソートする、右手左手で分けてソートすると文字列のソートアルゴリズムを入れる必要がある
-        n = aDateCount / 2
-        ' aDateCount is always even, so n is the number of records. The arrays get n+1 slots so
+        n = aDataCount / 2
+        ' aDataCount is always even, so n is the number of records. The arrays get n+1 slots so
         ' the right shift below can write index n. A value of -1 marks a slot not filled yet.
         Dim order_month(n) As Integer
         Dim Month(n) As Integer
@@ -1212,25 +1212,25 @@ Public Class Form_Main
         g.Clear(Color.White)
 
         Dim f_size_nomal As New System.Drawing.Font("HGPｺﾞｼｯｸM", 10)
-        Dim oriwarimodosi As Integer
+        Dim graphWidth As Integer
         Dim maemori As Single
         Dim pen_size As Integer = 10
         Dim pen_size2 As Integer = 10
 
         'グラフの大きさ調整
-        oriwarimodosi = PictureBox_G1.Width * 0.9
-        Dim yoko_kaku As Integer = PictureBox_G1.Height * 0.9
+        graphWidth = PictureBox_G1.Width * 0.9
+        Dim graphHeight As Integer = PictureBox_G1.Height * 0.9
 
         'グラフの作成
-        Dim line_yoko As Integer = oriwarimodosi * 0.9
-        Dim line_tate As Integer
-        Dim yoko_nyukaku As Integer = yoko_kaku * 0.9
+        Dim axisWidth As Integer = graphWidth * 0.9
+        Dim weekWidth As Integer
+        Dim axisHeight As Integer = graphHeight * 0.9
 
         '直線と文字の先端・末端のずれ
-        line_tate = line_yoko / 63
+        weekWidth = axisWidth / 63
         ' Pixels per score unit. The Y axis spans 0 to 3.0. For a 400 px high box this is 360,
         ' then 324, then 108 px per 1.0.
-        Dim division_yoko As Integer = yoko_nyukaku / 3
+        Dim scoreHeight As Integer = axisHeight / 3
 
         'グラフの軸を書き込む依頼
         g.TranslateTransform(PictureBox_G1.Width * 0.1, PictureBox_G1.Height * 0.9)
@@ -1249,18 +1249,18 @@ Public Class Form_Main
         size(8) = g.MeasureString(My.Resources.Graph_Str2, big_size)
 
         'X軸目盛の時間をひとつづつ書き込み
-        g.DrawString("3", big_size, Brushes.Black, 3 * line_tate - size(0).Width / 2, size(0).Height / 2)
-        g.DrawString("6", big_size, Brushes.Black, 6 * line_tate - size(1).Width / 2, size(0).Height / 2)
-        g.DrawString("12", big_size, Brushes.Black, 12 * line_tate - size(2).Width / 2, size(0).Height / 2)
-        g.DrawString("24", big_size, Brushes.Black, 24 * line_tate - size(3).Width / 2, size(0).Height / 2)
-        g.DrawString("36", big_size, Brushes.Black, 36 * line_tate - size(4).Width / 2, size(0).Height / 2)
-        g.DrawString("48", big_size, Brushes.Black, 48 * line_tate - size(5).Width / 2, size(0).Height / 2)
-        g.DrawString("60", big_size, Brushes.Black, 60 * line_tate - size(6).Width / 2, size(0).Height / 2)
+        g.DrawString("3", big_size, Brushes.Black, 3 * weekWidth - size(0).Width / 2, size(0).Height / 2)
+        g.DrawString("6", big_size, Brushes.Black, 6 * weekWidth - size(1).Width / 2, size(0).Height / 2)
+        g.DrawString("12", big_size, Brushes.Black, 12 * weekWidth - size(2).Width / 2, size(0).Height / 2)
+        g.DrawString("24", big_size, Brushes.Black, 24 * weekWidth - size(3).Width / 2, size(0).Height / 2)
+        g.DrawString("36", big_size, Brushes.Black, 36 * weekWidth - size(4).Width / 2, size(0).Height / 2)
+        g.DrawString("48", big_size, Brushes.Black, 48 * weekWidth - size(5).Width / 2, size(0).Height / 2)
+        g.DrawString("60", big_size, Brushes.Black, 60 * weekWidth - size(6).Width / 2, size(0).Height / 2)
 
         If Torveno_INI.INI_Language = 0 Then
-            g.DrawString(My.Resources.Graph_Str3, big_size, Brushes.Black, 67 * line_tate - size(7).Width / 2, size(7).Height / 2)
+            g.DrawString(My.Resources.Graph_Str3, big_size, Brushes.Black, 67 * weekWidth - size(7).Width / 2, size(7).Height / 2)
         Else
-            g.DrawString(My.Resources.Graph_Str3, big_size, Brushes.Black, 67 * line_tate - size(7).Width / 2, size(7).Height)
+            g.DrawString(My.Resources.Graph_Str3, big_size, Brushes.Black, 67 * weekWidth - size(7).Width / 2, size(7).Height)
         End If
 
         ' Y軸目盛
@@ -1274,69 +1274,69 @@ Public Class Form_Main
         maemori = -size2(0).Width * 1.5
 
         'Y軸目盛の数字を書き込み
-        g.DrawString("0.5", big_size, Brushes.Black, -size2(0).Width * 1.5, -0.5 * division_yoko - size2(0).Height / 2)
-        g.DrawString("1.0", big_size, Brushes.Black, -size2(1).Width * 1.5, -1.0 * division_yoko - size2(1).Height / 2)
-        g.DrawString("1.5", big_size, Brushes.Black, -size2(2).Width * 1.5, -1.5 * division_yoko - size2(2).Height / 2)
-        g.DrawString("2.0", big_size, Brushes.Black, -size2(3).Width * 1.5, -2.0 * division_yoko - size2(3).Height / 2)
-        g.DrawString("2.5", big_size, Brushes.Black, -size2(4).Width * 1.5, -2.5 * division_yoko - size2(4).Height / 2)
-        g.DrawString("3.0", big_size, Brushes.Black, -size2(5).Width * 1.5, -3.0 * division_yoko - size2(5).Height / 2)
+        g.DrawString("0.5", big_size, Brushes.Black, -size2(0).Width * 1.5, -0.5 * scoreHeight - size2(0).Height / 2)
+        g.DrawString("1.0", big_size, Brushes.Black, -size2(1).Width * 1.5, -1.0 * scoreHeight - size2(1).Height / 2)
+        g.DrawString("1.5", big_size, Brushes.Black, -size2(2).Width * 1.5, -1.5 * scoreHeight - size2(2).Height / 2)
+        g.DrawString("2.0", big_size, Brushes.Black, -size2(3).Width * 1.5, -2.0 * scoreHeight - size2(3).Height / 2)
+        g.DrawString("2.5", big_size, Brushes.Black, -size2(4).Width * 1.5, -2.5 * scoreHeight - size2(4).Height / 2)
+        g.DrawString("3.0", big_size, Brushes.Black, -size2(5).Width * 1.5, -3.0 * scoreHeight - size2(5).Height / 2)
         'Y軸の回転後の座標を調べる
-        g.DrawString(My.Resources.Graph_Str4, big_size, Brushes.Black, -size2(6).Width * 0.7, -3.25 * division_yoko - size2(6).Height / 2 + 2)
+        g.DrawString(My.Resources.Graph_Str4, big_size, Brushes.Black, -size2(6).Width * 0.7, -3.25 * scoreHeight - size2(6).Height / 2 + 2)
 
         Dim small_size As New System.Drawing.Font("HGPｺﾞｼｯｸM", 10)
         '手術側とグラフ虚実の説明を書き込み
-        g.FillEllipse(Brushes.Red, 10 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawEllipse(Pens.Black, 10 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawString(My.Resources.Graph_Str5, small_size, Brushes.Red, 12 * line_tate, CInt(-3.25 * division_yoko - ((size2(6).Height) / 2)) + 2)
+        g.FillEllipse(Brushes.Red, 10 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawEllipse(Pens.Black, 10 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawString(My.Resources.Graph_Str5, small_size, Brushes.Red, 12 * weekWidth, CInt(-3.25 * scoreHeight - ((size2(6).Height) / 2)) + 2)
 
-        g.FillRectangle(Brushes.Red, 22 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawRectangle(Pens.Black, 22 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawString(My.Resources.Graph_Str6, small_size, Brushes.Red, 24 * line_tate, CInt(-3.25 * division_yoko - ((size2(6).Height) / 2)) + 2)
+        g.FillRectangle(Brushes.Red, 22 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawRectangle(Pens.Black, 22 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawString(My.Resources.Graph_Str6, small_size, Brushes.Red, 24 * weekWidth, CInt(-3.25 * scoreHeight - ((size2(6).Height) / 2)) + 2)
 
-        g.FillEllipse(Brushes.Blue, 34 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawEllipse(Pens.Black, 34 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawString(My.Resources.Graph_Str7, small_size, Brushes.Blue, 36 * line_tate, CInt(-3.25 * division_yoko - ((size2(6).Height) / 2)) + 2)
+        g.FillEllipse(Brushes.Blue, 34 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawEllipse(Pens.Black, 34 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawString(My.Resources.Graph_Str7, small_size, Brushes.Blue, 36 * weekWidth, CInt(-3.25 * scoreHeight - ((size2(6).Height) / 2)) + 2)
 
-        g.FillRectangle(Brushes.Blue, 46 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawRectangle(Pens.Black, 46 * line_tate, CSng(-3.25 * division_yoko - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
-        g.DrawString(My.Resources.Graph_Str8, small_size, Brushes.Blue, 48 * line_tate, CInt(-3.25 * division_yoko - ((size2(6).Height) / 2)) + 2)
+        g.FillRectangle(Brushes.Blue, 46 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawRectangle(Pens.Black, 46 * weekWidth, CSng(-3.25 * scoreHeight - ((size2(6).Height) / 2) + 2), pen_size, pen_size)
+        g.DrawString(My.Resources.Graph_Str8, small_size, Brushes.Blue, 48 * weekWidth, CInt(-3.25 * scoreHeight - ((size2(6).Height) / 2)) + 2)
 
         'Y軸をひっくり返す
         g.ScaleTransform(1, -1)
 
         'Y軸とX軸を書き込む
-        g.DrawLine(Pens.Black, 0, 0, 0, CSng(yoko_kaku * 0.9))
-        g.DrawLine(Pens.Black, 0, 0, CSng(oriwarimodosi * 0.9), 0)
+        g.DrawLine(Pens.Black, 0, 0, 0, CSng(graphHeight * 0.9))
+        g.DrawLine(Pens.Black, 0, 0, CSng(graphWidth * 0.9), 0)
 
         'Y軸とX軸の2本の線と、それぞれの端にもう一つの軸を書き込む
-        g.DrawLine(Pens.Gray, CSng(oriwarimodosi * 0.9), 0, CSng(oriwarimodosi * 0.9), CSng(yoko_kaku * 0.9))
-        g.DrawLine(Pens.Gray, 0, CSng(yoko_kaku * 0.9), CSng(oriwarimodosi * 0.9), CSng(yoko_kaku * 0.9))
+        g.DrawLine(Pens.Gray, CSng(graphWidth * 0.9), 0, CSng(graphWidth * 0.9), CSng(graphHeight * 0.9))
+        g.DrawLine(Pens.Gray, 0, CSng(graphHeight * 0.9), CSng(graphWidth * 0.9), CSng(graphHeight * 0.9))
 
         'グラフの中に0.5ずつの中間線を書き込む
-        g.DrawLine(Pens.LightGray, 0, CSng(0.5 * division_yoko), CSng(oriwarimodosi * 0.9), CSng(0.5 * division_yoko))
-        g.DrawLine(Pens.LightGray, 0, CSng(1.0 * division_yoko), CSng(oriwarimodosi * 0.9), CSng(1.0 * division_yoko))
-        g.DrawLine(Pens.LightGray, 0, CSng(1.5 * division_yoko), CSng(oriwarimodosi * 0.9), CSng(1.5 * division_yoko))
-        g.DrawLine(Pens.LightGray, 0, CSng(2.0 * division_yoko), CSng(oriwarimodosi * 0.9), CSng(2.0 * division_yoko))
-        g.DrawLine(Pens.LightGray, 0, CSng(2.5 * division_yoko), CSng(oriwarimodosi * 0.9), CSng(2.5 * division_yoko))
+        g.DrawLine(Pens.LightGray, 0, CSng(0.5 * scoreHeight), CSng(graphWidth * 0.9), CSng(0.5 * scoreHeight))
+        g.DrawLine(Pens.LightGray, 0, CSng(1.0 * scoreHeight), CSng(graphWidth * 0.9), CSng(1.0 * scoreHeight))
+        g.DrawLine(Pens.LightGray, 0, CSng(1.5 * scoreHeight), CSng(graphWidth * 0.9), CSng(1.5 * scoreHeight))
+        g.DrawLine(Pens.LightGray, 0, CSng(2.0 * scoreHeight), CSng(graphWidth * 0.9), CSng(2.0 * scoreHeight))
+        g.DrawLine(Pens.LightGray, 0, CSng(2.5 * scoreHeight), CSng(graphWidth * 0.9), CSng(2.5 * scoreHeight))
         'グラフの中に健常人範囲をようの4角を色付きで書き込む
         For i As Integer = 0 To 5
-            Dim min_min As Point = New Point(Torveno_norm(i).Week * line_tate, Torveno_norm(i).MIN * division_yoko)
-            Dim min_max As Point = New Point(Torveno_norm(i + 1).Week * line_tate, Torveno_norm(i + 1).MIN * division_yoko)
-            Dim max_max As Point = New Point(Torveno_norm(i + 1).Week * line_tate, Torveno_norm(i + 1).MAX * division_yoko)
-            Dim max_min As Point = New Point(Torveno_norm(i).Week * line_tate, Torveno_norm(i).MAX * division_yoko)
+            Dim min_min As Point = New Point(Torveno_norm(i).Week * weekWidth, Torveno_norm(i).MIN * scoreHeight)
+            Dim min_max As Point = New Point(Torveno_norm(i + 1).Week * weekWidth, Torveno_norm(i + 1).MIN * scoreHeight)
+            Dim max_max As Point = New Point(Torveno_norm(i + 1).Week * weekWidth, Torveno_norm(i + 1).MAX * scoreHeight)
+            Dim max_min As Point = New Point(Torveno_norm(i).Week * weekWidth, Torveno_norm(i).MAX * scoreHeight)
             Dim smallpoly() As Point = {min_min, min_max, max_max, max_min}
 
             '閉じた多角形を線分色付き
             g.DrawPolygon(Pens.LightGray, smallpoly)
             g.FillPolygon(Brushes.LightGray, smallpoly)
-            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, CSng(Torveno_norm(i).MAX * division_yoko), Torveno_norm(i + 1).Week * line_tate, CSng(Torveno_norm(i + 1).MAX * division_yoko))
-            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, CSng(Torveno_norm(i).MIN * division_yoko), Torveno_norm(i + 1).Week * line_tate, CSng(Torveno_norm(i + 1).MIN * division_yoko))
+            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * weekWidth, CSng(Torveno_norm(i).MAX * scoreHeight), Torveno_norm(i + 1).Week * weekWidth, CSng(Torveno_norm(i + 1).MAX * scoreHeight))
+            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * weekWidth, CSng(Torveno_norm(i).MIN * scoreHeight), Torveno_norm(i + 1).Week * weekWidth, CSng(Torveno_norm(i + 1).MIN * scoreHeight))
         Next
 
         'X軸の目盛代わりの細い線を書き込む
         For i As Integer = 0 To 6
             ' Vertical guide at each norm month, drawn only up to that month's MAX.
-            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * line_tate, 0, Torveno_norm(i).Week * line_tate, CSng(Torveno_norm(i).MAX * division_yoko))
+            g.DrawLine(Pens.Gray, Torveno_norm(i).Week * weekWidth, 0, Torveno_norm(i).Week * weekWidth, CSng(Torveno_norm(i).MAX * scoreHeight))
         Next
 
         '結果値のプロットとその接続を書き込む。
@@ -1361,31 +1361,31 @@ Public Class Form_Main
                                 If Score_On_Gragh(i).Week <> -1 Then
                                     ' Markers are centred on the point. With pen_size 10 the box
                                     ' starts 5 px left of and 5 px below the value.
-                                    g.FillEllipse(Brushes.Red, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
-                                    g.DrawEllipse(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.FillEllipse(Brushes.Red, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
+                                    g.DrawEllipse(Pens.Black, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
 
                                     ' The counter is non-zero once this hand-and-side series has a
                                     ' point, so each new point is joined to the previous one of
                                     ' the same series.
                                     If Score_On_RightHand_Right_Side Then
-                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_RightHand_Right_Side.X, LastScore_On_RightHand_Right_Side.Y)
+                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * weekWidth, CSng(Score_On_Gragh(i).Score * scoreHeight), LastScore_On_RightHand_Right_Side.X, LastScore_On_RightHand_Right_Side.Y)
                                     End If
                                     Score_On_RightHand_Right_Side += 1
-                                    LastScore_On_RightHand_Right_Side.X = Score_On_Gragh(i).Week * line_tate
-                                    LastScore_On_RightHand_Right_Side.Y = Score_On_Gragh(i).Score * division_yoko
+                                    LastScore_On_RightHand_Right_Side.X = Score_On_Gragh(i).Week * weekWidth
+                                    LastScore_On_RightHand_Right_Side.Y = Score_On_Gragh(i).Score * scoreHeight
                                 End If
                             End If
                         Case My.Resources.Side1
                             If Score_On_Gragh(i).Score <> -1 Then
                                 If Score_On_Gragh(i).Week <> -1 Then
-                                    g.FillRectangle(Brushes.Red, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
-                                    g.DrawRectangle(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.FillRectangle(Brushes.Red, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
+                                    g.DrawRectangle(Pens.Black, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
                                     If Score_On_RightHand_Left_Side Then
-                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_RightHand_Left_Side.X, LastScore_On_RightHand_Left_Side.Y)
+                                        g.DrawLine(Pens.Red, Score_On_Gragh(i).Week * weekWidth, CSng(Score_On_Gragh(i).Score * scoreHeight), LastScore_On_RightHand_Left_Side.X, LastScore_On_RightHand_Left_Side.Y)
                                     End If
                                     Score_On_RightHand_Left_Side += 1
-                                    LastScore_On_RightHand_Left_Side.X = Score_On_Gragh(i).Week * line_tate
-                                    LastScore_On_RightHand_Left_Side.Y = Score_On_Gragh(i).Score * division_yoko
+                                    LastScore_On_RightHand_Left_Side.X = Score_On_Gragh(i).Week * weekWidth
+                                    LastScore_On_RightHand_Left_Side.Y = Score_On_Gragh(i).Score * scoreHeight
                                 End If
                             End If
                     End Select
@@ -1394,27 +1394,27 @@ Public Class Form_Main
                         Case My.Resources.Side0
                             If Score_On_Gragh(i).Score <> -1 Then
                                 If Score_On_Gragh(i).Week <> -1 Then
-                                    g.FillEllipse(Brushes.Blue, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
-                                    g.DrawEllipse(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.FillEllipse(Brushes.Blue, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
+                                    g.DrawEllipse(Pens.Black, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
                                     If Score_On_LeftHand_Right_Side Then
-                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_LeftHand_Right_Side.X, LastScore_On_LeftHand_Right_Side.Y)
+                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * weekWidth, CSng(Score_On_Gragh(i).Score * scoreHeight), LastScore_On_LeftHand_Right_Side.X, LastScore_On_LeftHand_Right_Side.Y)
                                     End If
                                     Score_On_LeftHand_Right_Side += 1
-                                    LastScore_On_LeftHand_Right_Side.X = Score_On_Gragh(i).Week * line_tate
-                                    LastScore_On_LeftHand_Right_Side.Y = Score_On_Gragh(i).Score * division_yoko
+                                    LastScore_On_LeftHand_Right_Side.X = Score_On_Gragh(i).Week * weekWidth
+                                    LastScore_On_LeftHand_Right_Side.Y = Score_On_Gragh(i).Score * scoreHeight
                                 End If
                             End If
                         Case My.Resources.Side1
                             If Score_On_Gragh(i).Score <> -1 Then
                                 If Score_On_Gragh(i).Week <> -1 Then
-                                    g.FillRectangle(Brushes.Blue, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
-                                    g.DrawRectangle(Pens.Black, CSng(Score_On_Gragh(i).Week * line_tate - pen_size / 2), CSng(Score_On_Gragh(i).Score * division_yoko - pen_size / 2), pen_size, pen_size)
+                                    g.FillRectangle(Brushes.Blue, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
+                                    g.DrawRectangle(Pens.Black, CSng(Score_On_Gragh(i).Week * weekWidth - pen_size / 2), CSng(Score_On_Gragh(i).Score * scoreHeight - pen_size / 2), pen_size, pen_size)
                                     If Score_On_LeftHand_Left_Side Then
-                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * line_tate, CSng(Score_On_Gragh(i).Score * division_yoko), LastScore_On_LeftHand_Left_Side.X, LastScore_On_LeftHand_Left_Side.Y)
+                                        g.DrawLine(Pens.Blue, Score_On_Gragh(i).Week * weekWidth, CSng(Score_On_Gragh(i).Score * scoreHeight), LastScore_On_LeftHand_Left_Side.X, LastScore_On_LeftHand_Left_Side.Y)
                                     End If
                                     Score_On_LeftHand_Left_Side += 1
-                                    LastScore_On_LeftHand_Left_Side.X = Score_On_Gragh(i).Week * line_tate
-                                    LastScore_On_LeftHand_Left_Side.Y = Score_On_Gragh(i).Score * division_yoko
+                                    LastScore_On_LeftHand_Left_Side.X = Score_On_Gragh(i).Week * weekWidth
+                                    LastScore_On_LeftHand_Left_Side.Y = Score_On_Gragh(i).Score * scoreHeight
                                 End If
                             End If
                     End Select
@@ -1608,25 +1608,25 @@ Public Class Form_Main
         Dim F As Form_Report
         Dim PngFileName As String
 
-        Dim ht As Integer = GetOS()
-        Dim i_n As String
+        Dim osKind As Integer = GetOS()
+        Dim wkFolder As String
 
 
-        ' ht = 1 puts the graph image under the inetpub folder. Otherwise it goes in the data
+        ' osKind = 1 puts the graph image under the inetpub folder. Otherwise it goes in the data
         ' folder.
-        If ht = 1 Then
+        If osKind = 1 Then
             'Web
-            i_n = "C:\inetpub\wwwroot\"
+            wkFolder = "C:\inetpub\wwwroot\"
         Else
-            i_n = "c:\"
-            i_n = Torveno_INI.INI_DataPath & "\"
+            wkFolder = "c:\"
+            wkFolder = Torveno_INI.INI_DataPath & "\"
         End If
 
         ' Dir returns an empty string when the folder is missing, and the data folder is used
         ' instead.
-        If Dir(i_n, FileAttribute.Directory) = "" Then
-            i_n = "c:\"
-            i_n = Torveno_INI.INI_DataPath & "\"
+        If Dir(wkFolder, FileAttribute.Directory) = "" Then
+            wkFolder = "c:\"
+            wkFolder = Torveno_INI.INI_DataPath & "\"
         End If
 
         ' In list mode the graph has not been drawn for this patient yet, so it is drawn now for
@@ -1638,7 +1638,7 @@ Public Class Form_Main
         ' リストから写真
         With Me.PictureBox_G1
             If (.Image Is Nothing = False) Then
-                PngFileName = i_n & "Torveno_test.png"
+                PngFileName = wkFolder & "Torveno_test.png"
                 ' Each report replaces the previous Torveno_test.png.
                 .Image.Save(PngFileName.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
             End If
@@ -1657,14 +1657,14 @@ Public Class Form_Main
         ' There are seven slots, so shifting one place past the fifth entry stays in bounds.
         Dim Date_Data1(6) As String
         Dim Date_Data2(6) As Date
-        Dim day_c3 As String
-        Dim day_c As String
+        Dim wkTestDate As String
+        Dim wkTestID As String
         Dim day_no As Integer
         Dim c1 As Integer
-        Dim c2 As Integer
-        Dim c6 As Integer
+        Dim insertAt As Integer
+        Dim nKept As Integer
         Dim out_data As OutTestData
-        c6 = 0
+        nKept = 0
 
 
         '検査データを開く　NULLの場合には""に変換
@@ -1674,30 +1674,30 @@ Public Class Form_Main
                        ADODB.LockTypeEnum.adLockOptimistic)
 
         Do Until RsData.EOF = True
-            day_c3 = CheckNULL(RsData![TestDate].Value)
-            day_c = CheckNULL(RsData![Test_ID].Value)   'データの更新
-            Dim day_c2 As Date = CDate(day_c3)  'データの更新
-            ' c2 becomes the number of kept dates newer than this one, which is where it is
-            ' inserted. For kept dates [newest, oldest], a date between them gives c2 = 1. It is
+            wkTestDate = CheckNULL(RsData![TestDate].Value)
+            wkTestID = CheckNULL(RsData![Test_ID].Value)   'データの更新
+            Dim wkDate As Date = CDate(wkTestDate)  'データの更新
+            ' insertAt becomes the number of kept dates newer than this one, which is where it is
+            ' inserted. For kept dates [newest, oldest], a date between them gives insertAt = 1. It is
             ' shifted in, and the oldest moves to slot 2.
-            c2 = 0
-            For c1 = 0 To c6 - 1   'Bより古い物の個数を数える
-                If Date_Data2(c1) > day_c2 Then
-                    c2 = c1 + 1
+            insertAt = 0
+            For c1 = 0 To nKept - 1   'Bより古い物の個数を数える
+                If Date_Data2(c1) > wkDate Then
+                    insertAt = c1 + 1
                 End If
             Next
-            For c1 = 0 To 5 - c2   'Bより新しい物と、Aを記録する。
+            For c1 = 0 To 5 - insertAt   'Bより新しい物と、Aを記録する。
                 Date_Data2(6 - c1) = Date_Data2(5 - c1)
                 Date_Data1(6 - c1) = Date_Data1(5 - c1)
             Next
 
-            Date_Data2(c2) = day_c2
-            Date_Data1(c2) = day_c    'データの更新
-            c6 = c6 + 1
-            ' Only the five newest tests are kept. A sixth, older date lands at slot 5, but c6
+            Date_Data2(insertAt) = wkDate
+            Date_Data1(insertAt) = wkTestID    'データの更新
+            nKept = nKept + 1
+            ' Only the five newest tests are kept. A sixth, older date lands at slot 5, but nKept
             ' stays at 5, so that slot is never read.
-            If c6 > 5 Then
-                c6 = 5
+            If nKept > 5 Then
+                nKept = 5
             End If
             RsData.MoveNext()
         Loop
@@ -1705,7 +1705,7 @@ Public Class Form_Main
 
         ' One report column per kept test, newest first as day_no 1. Each record is reopened by
         ' GlobalID and Test_ID, so Date_Data1 must hold Test_ID values.
-        For c3 As Integer = 0 To c6 - 1
+        For c3 As Integer = 0 To nKept - 1
             '新しいものからc3番目の物 データの更新
             RsData.Open("[data] where [GlobalID]='" & Replace(CurrentPatient.GlobalID, "'", "''") & "' and [Test_ID]='" & Replace(Date_Data1(c3), "'", "''") & "'", DB_Torveno, _
                        ADODB.CursorTypeEnum.adOpenDynamic, _

@@ -7,7 +7,7 @@ Partial Public Class Form_Test
 
     Private Sub Form_Test_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strBuf As String
-        Dim Item01 As Long
+        Dim lMonths As Long
         Dim Item02 As String
         Dim Rs_AviTest As ADODB.Recordset
 
@@ -32,8 +32,8 @@ Partial Public Class Form_Test
             ' DateDiff by month counts month boundaries crossed, not whole months. The last day of
             ' one month to the first of the next gives 1. The text date is parsed back using the
             ' current culture.
-            Item01 = DateDiff(DateInterval.Month, mOpeDate, CDate(TextBox_Test02.Text), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            TextBox2.Text = CStr(Item01)
+            lMonths = DateDiff(DateInterval.Month, mOpeDate, CDate(TextBox_Test02.Text), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            TextBox2.Text = CStr(lMonths)
             ' On a new test every score control starts disabled.
             DisableButton()
             Button3.Visible = False

@@ -281,12 +281,12 @@ Partial Public Class Form_Test
     ''' <summary>
     ''' DBNull becomes "", and any other value is returned converted to a string.
     ''' </summary>
-    Public Function CheckNULL_G(ByRef aaa) As String
+    Public Function CheckNULL_G(ByRef aValue) As String
 
-        If IsDBNull(aaa) Then
+        If IsDBNull(aValue) Then
             CheckNULL_G = ""
         Else
-            CheckNULL_G = aaa
+            CheckNULL_G = aValue
         End If
 
     End Function

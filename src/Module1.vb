@@ -57,15 +57,15 @@ Module Module1
         WritePrivateProfileString(SectionName, KeyName, KeyValue, Torveno_INI.FileName)
 
         KeyName = "UseCamera"
-        Dim AAA As Integer
+        Dim UseCamera As Integer
         If Torveno_INI.INI_Camera Then
-            AAA = 1
+            UseCamera = 1
         Else
-            AAA = 0
+            UseCamera = 0
         End If
         ' The Integer is converted to "1" or "0", which GetPrivateProfileInt reads back as the
         ' Boolean INI_Camera.
-        WritePrivateProfileString(SectionName, KeyName, AAA, Torveno_INI.FileName)
+        WritePrivateProfileString(SectionName, KeyName, UseCamera, Torveno_INI.FileName)
 
         KeyName = "Device"
         KeyValue = Torveno_INI.INI_Device
@@ -277,13 +277,13 @@ Module Module1
     ''' <summary>
     ''' DBNull becomes EMPTYSTR. Any other value is converted implicitly to String on return.
     ''' </summary>
-    Public Function CheckNULL(ByRef aaa As Object) As String
+    Public Function CheckNULL(ByRef aValue As Object) As String
 
-        If (IsDBNull(aaa)) Then
+        If (IsDBNull(aValue)) Then
             Return EMPTYSTR
 
         Else
-            Return aaa
+            Return aValue
         End If
 
     End Function
@@ -464,57 +464,57 @@ Module Module1
     ''' -1 means nothing was selected and scores 0. Otherwise the score is 5 minus the index, so
     ''' index 0 gives 5 and index 4 gives 1.
     ''' </summary>
-    Public Function CheckField(ByVal AAA As Integer) As Integer
+    Public Function CheckField(ByVal aIndex As Integer) As Integer
 
-        If (AAA) = -1 Then Return 0
-        Return 5 - AAA
+        If (aIndex) = -1 Then Return 0
+        Return 5 - aIndex
     End Function
     ''' <summary>
     ''' Same rule with 3 as the top score: index 0 gives 3 and index 2 gives 1.
     ''' </summary>
-    Public Function CheckField_S2PD(ByVal AAA As Integer) As Integer
-        If (AAA) = -1 Then Return 0
-        Return 3 - AAA
+    Public Function CheckField_S2PD(ByVal aIndex As Integer) As Integer
+        If (aIndex) = -1 Then Return 0
+        Return 3 - aIndex
     End Function
     ''*********　STIチェックシート　得点計算
-    Public Function CheckField_STI(ByVal AAA As Boolean, ByVal BBB As Boolean,
-                                ByVal CCC As Boolean) As Integer
-        ' Precedence makes this test (CCC = True) first, so 1 is returned only when all three
+    Public Function CheckField_STI(ByVal aTrial1 As Boolean, ByVal aTrial2 As Boolean,
+                                ByVal aTrial3 As Boolean) As Integer
+        ' Precedence makes this test (aTrial3 = True) first, so 1 is returned only when all three
         ' boxes are True.
-        If AAA And BBB And CCC = True Then Return 1
+        If aTrial1 And aTrial2 And aTrial3 = True Then Return 1
         Return 0
     End Function
 
     ''' <summary>
     ''' Same rule with 4 as the top score: index 0 gives 4 and index 3 gives 1.
     ''' </summary>
-    Public Function CheckField_SLM(ByVal AAA As Integer) As Integer
-        If (AAA) = -1 Then Return 0
-        Return 4 - AAA
+    Public Function CheckField_SLM(ByVal aIndex As Integer) As Integer
+        If (aIndex) = -1 Then Return 0
+        Return 4 - aIndex
     End Function
-    Public Function CheckField_MMT(ByVal AAA As Integer) As Integer
-        If (AAA) = -1 Then Return 0
-        Return 5 - AAA
+    Public Function CheckField_MMT(ByVal aIndex As Integer) As Integer
+        If (aIndex) = -1 Then Return 0
+        Return 5 - aIndex
     End Function
     ''' <summary>
     ''' A null Jamar value becomes "0" rather than an empty string, so later numeric use still gets
     ''' a number.
     ''' </summary>
-    Public Function Check_Jamar(ByRef aaa As Object) As String
+    Public Function Check_Jamar(ByRef aValue As Object) As String
 
-        If (IsDBNull(aaa)) Then
+        If (IsDBNull(aValue)) Then
             Return CStr(0)
 
         Else
-            Return aaa
+            Return aValue
         End If
 
     End Function
     ''' <summary>
     ''' -1 (no selection) becomes 4 so that ITAMI_Score(4) gives 0 points, the same as index 3.
     ''' </summary>
-    Public Function CheckField_ITAMI(ByVal AAA As Integer) As Integer
-        If (AAA) = -1 Then Return 4
-        Return AAA
+    Public Function CheckField_ITAMI(ByVal aIndex As Integer) As Integer
+        If (aIndex) = -1 Then Return 4
+        Return aIndex
     End Function
 End Module
