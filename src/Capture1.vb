@@ -13,8 +13,6 @@ Public Class Capture1
     Public Const DEFAULTCAMERAFILTERCAPTION As String = "Camera"
 
     Public gGrpInfo As New DSUSelectCameraDialog.VIDEOCAPTUREGRAPHINFO ' ビデオキャプチャデバイス
-    Private Grpinfo_Check1 As New DSUSelectCameraDialog.VIDEOCAPTUREGRAPHINFO
-    Private GrpInfo1 As New DSUSelectCameraDialog.VIDEOCAPTUREGRAPHINFO
 
 
     ' グラフ内のフィルタ・ピン・フォーマット 情報
@@ -54,8 +52,7 @@ Public Class Capture1
     Public Function GetEncoderList() As Integer
         ' fltlist is replaced on every call, and the count covers every listed video compressor.
         fltlist = DSUtility.EnumFilters(DSConst.FilterCategoryGUID.CLSID_VideoCompressorCategory)
-        Dim lcnt As Integer = fltlist.Count()
-        Return lcnt
+        Return fltlist.Count
     End Function
     Public Sub close()
         DSUtility.ReleaseInstance(gGrpInfo.Graph)
@@ -73,8 +70,7 @@ Public Class Capture1
         End If
         gGrpInfo.Graph = DSUtility.CreateNewGraph()
         mDevList = DSUtility.EnumFilters(DSConst.FilterCategoryGUID.CLSID_VideoInputDeviceCategory)
-        Dim lCnt As Integer = mDevList.Count
-        Return lCnt
+        Return mDevList.Count
     End Function
 
 
@@ -138,7 +134,6 @@ Public Class Capture1
               (lfInfo.VideoSize.Width = vinfo.BmiHeader.Width And lfInfo.VideoSize.Height = vinfo.BmiHeader.Height) Then
                 aFormNo = lFmt
             End If
-            lfInfo = Nothing
         Next
 
         lCnt = mFmtList.Count
@@ -146,19 +141,11 @@ Public Class Capture1
     End Function
 
     Public Function GetMediaTypeName1(ByVal aStr As String) As String
-        Dim lStr As String
-
-        lStr = DSUtility.GetMediaTypeName(aStr)
-
-        Return lStr
+        Return DSUtility.GetMediaTypeName(aStr)
     End Function
 
     Public Function CompGUIDString1(ByVal aStr As String) As Boolean
-        Dim lFlg As Boolean
-
-        lFlg = DSUtility.CompGUIDString(aStr, DSConst.FormatTypeGUID.FORMAT_VideoInfo)
-
-        Return lFlg
+        Return DSUtility.CompGUIDString(aStr, DSConst.FormatTypeGUID.FORMAT_VideoInfo)
     End Function
 
     Public Sub ClearFilter()

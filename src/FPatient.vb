@@ -266,9 +266,7 @@ Public Class FPatient
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim Camera As Boolean = True
-
-        Camera = DSModule.IsCameraOnPC()
+        Dim Camera As Boolean = DSModule.IsCameraOnPC()
 
         ' The camera needs both a device on this PC and the INI setting turned on.
         If Camera = False Or Torveno_INI.INI_Camera = False Then
@@ -288,8 +286,8 @@ Public Class FPatient
 
                 ' Frames flow from capture to Snapshot1 to GenericFilter1. Each TakeSnapshot call
                 ' pushes one frame into GenericFilter1_ProcessData.
-                Dim bln As Boolean = DsCapture1.OutputPin.Connect(Snapshot1.InputPin)
-                bln = Snapshot1.OutputPin.Connect(GenericFilter1.InputPin)
+                DsCapture1.OutputPin.Connect(Snapshot1.InputPin)
+                Snapshot1.OutputPin.Connect(GenericFilter1.InputPin)
 
                 ' Capture starts only after the pins are connected, so the first frames already
                 ' reach the preview and snapshot chain.

@@ -65,41 +65,35 @@ Public Class Form_Camera
 
 
     Private Function Stop_Record() As Boolean
-        Dim myFunction As Boolean
         Timer2.Enabled = False  '--タイマー停止
-        myFunction = False
         Me.Cursor = Cursors.WaitCursor
         If IsCamera = True Then                 'カメラがある場合のみ実行
             DsVideoLogger1.Enabled = False
         End If
         Me.Cursor = Cursors.Default
-        myFunction = True
-        If myFunction = True Then
-            AVIRecodeOK = True
-            'ビデオ情報更新
-            If mSamplingedAVIName <> "" Then
-                System.IO.File.Delete(mSamplingedAVIName)
-            End If
-            mSamplingedAVIName = mSaveFile
-            ' The shown elapsed text, such as "12.3", becomes the saved duration.
-            mSamplingedSaveTime = TextBox1.Text
+        AVIRecodeOK = True
+        'ビデオ情報更新
+        If mSamplingedAVIName <> "" Then
+            System.IO.File.Delete(mSamplingedAVIName)
         End If
+        mSamplingedAVIName = mSaveFile
+        ' The shown elapsed text, such as "12.3", becomes the saved duration.
+        mSamplingedSaveTime = TextBox1.Text
     End Function
 
     Private Function Start_Recode() As Boolean
-        Dim myFunciton As Boolean
-        Dim Str As String
+        Dim lFolder As String
         mStartOk = False
-        Str = Torveno_INI.INI_DataPath & "\video\"
+        lFolder = Torveno_INI.INI_DataPath & "\video\"
         If Torveno_INI.INI_Camera = True Then
-            If Str <> "" Then
-                If Str.EndsWith("\") = False Then
-                    Str = Str & "\"
+            If lFolder <> "" Then
+                If lFolder.EndsWith("\") = False Then
+                    lFolder = lFolder & "\"
                 End If
             End If
             ' The name is a 14-digit local timestamp plus "_01.avi", so two recordings started
             ' within the same second get the same name.
-            mSaveFile = Str & Format(Now(), "yyyyMMddHHmmss") & "_01.avi"
+            mSaveFile = lFolder & Format(Now(), "yyyyMMddHHmmss") & "_01.avi"
         Else
             ' Without a camera setting the name stays empty, and the logger is never enabled,
             ' because IsCamera stays False.
@@ -114,8 +108,7 @@ Public Class Form_Camera
         myTime.intSec = 0
         myTime.timeStart = Now()
         mStartOk = True
-        myFunciton = True
-        Return myFunciton
+        Return True
     End Function
 
     Private Sub Form_Camera_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -144,10 +137,8 @@ Public Class Form_Camera
     Private Sub Form_Camera_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         'FormClosin時borCheck用 録画中は閉じない
         Dim bRet As Boolean
-        Dim Str() As String
         Dim Cap As Vcl.Strings
         Dim MySet As Mitov.VideoLab.DSVideoCompressionItem
-        Dim i As Integer
         Dim Fm As Long
         isSampling = False
         isPlay = False
@@ -179,11 +170,7 @@ Public Class Form_Camera
                     End If
 
                     Cap = New Vcl.Strings
-                    bRet = DsVideoLogger1.VideoCompression.GetCompressorList(Cap)
-                    ReDim Str(100)
-                    For i = 0 To Cap.Count - 1
-                        Str(i) = Cap(i)
-                    Next
+                    DsVideoLogger1.VideoCompression.GetCompressorList(Cap)
                     MySet = New Mitov.VideoLab.DSVideoCompressionItem
                     ' INI_Encorder is an index into the compressor list and must lie between 0 and
                     ' Cap.Count - 1.
@@ -191,9 +178,9 @@ Public Class Form_Camera
                     DsVideoLogger1.VideoCompression.Compressions.Add(MySet)
                     DsVideoLogger1.VideoCompression.Enabled = True
                     'VideoResizeの入力ピンをVideoCaptureの出力ピンに接続
-                    bRet = DsCapture1.OutputPin.Connect(Resize1.InputPin)
+                    DsCapture1.OutputPin.Connect(Resize1.InputPin)
                     'VideoWriterの入力ピンをVideoResizeの出力ピンに接続
-                    bRet = Resize1.OutputPin.Connect(DsVideoLogger1.InputPin)
+                    Resize1.OutputPin.Connect(DsVideoLogger1.InputPin)
                     Resize1.Enabled = True
                     DsCapture1.Enabled = True
                 End If

@@ -401,9 +401,7 @@ Public Class Form_Config
 
     Private Sub ComboBox_Format1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox_Format1.SelectedValueChanged
         '[x] のついた解像度は選択できないようにする
-        Dim str As String = ComboBox_Format1.Text.ToString
-
-        Dim nlen As Integer = Len(str)
+        Dim str As String = ComboBox_Format1.Text
         ' Mid returns the whole string when it is shorter than 3 characters. An empty selection
         ' never matches.
         Dim str3 As String = Mid(str, 1, 3)
@@ -421,7 +419,7 @@ Public Class Form_Config
     End Sub
 
     Private Sub ComboBox_Encorder_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox_Encorder.SelectedValueChanged
-        Dim str As String = ComboBox_Encorder.Text.ToString
+        Dim str As String = ComboBox_Encorder.Text
         Dim str3 As String = Mid(str, 1, 3)
 
         If str3 = "[x]" Then

@@ -11,7 +11,6 @@ Public Class Form_MDI
 
         Call LoadIniFile()
 
-        EMPTYSTR = "--- EMPTY ---"
         EMPTYSTR = ""
         EmptyDate = CDate("1990/1/1")
 

@@ -628,7 +628,6 @@ Public Class Form_Main
             Dim outData As OutTestData
             Dim wk1 As Long
             Dim wkTestDate As String
-            Dim wk2 As DateInterval
 
             ' データは　GlobalID　がなければ表示しない
             ' 結果一覧に追加
@@ -640,9 +639,8 @@ Public Class Form_Main
                 'データの月を入力
                 If isEditPatient AndAlso wkOpeDate <> CurrentPatient.Ope_Date Then
 
-                    wk2 = DateInterval.Month
                     wkTestDate = CheckNULL(RsData![TestDate].Value)   ' 試験の時間
-                    wk1 = DateDiff(wk2, CurrentPatient.Ope_Date, DateValue(wkTestDate))
+                    wk1 = DateDiff(DateInterval.Month, CurrentPatient.Ope_Date, DateValue(wkTestDate))
                     ' The new month is written into the current record. ADO saves pending field
                     ' changes when the cursor moves on with MoveNext below. It must be written
                     ' before the Month column is read for display.
@@ -1211,11 +1209,8 @@ Public Class Form_Main
         ' 背景色
         g.Clear(Color.White)
 
-        Dim f_size_nomal As New System.Drawing.Font("HGPｺﾞｼｯｸM", 10)
         Dim graphWidth As Integer
-        Dim maemori As Single
         Dim pen_size As Integer = 10
-        Dim pen_size2 As Integer = 10
 
         'グラフの大きさ調整
         graphWidth = PictureBox_G1.Width * 0.9
@@ -1271,7 +1266,6 @@ Public Class Form_Main
         size2(4) = g.MeasureString("2.5", big_size)
         size2(5) = g.MeasureString("3.0", big_size)
         size2(6) = g.MeasureString(My.Resources.Graph_Str4, big_size)
-        maemori = -size2(0).Width * 1.5
 
         'Y軸目盛の数字を書き込み
         g.DrawString("0.5", big_size, Brushes.Black, -size2(0).Width * 1.5, -0.5 * scoreHeight - size2(0).Height / 2)
@@ -1420,7 +1414,6 @@ Public Class Form_Main
                     End Select
             End Select
         Next
-        f_size_nomal.Dispose()
         big_size.Dispose()
         small_size.Dispose()
     End Sub
@@ -1551,7 +1544,6 @@ Public Class Form_Main
                         ADODB.CursorTypeEnum.adOpenDynamic, _
                         ADODB.LockTypeEnum.adLockOptimistic)
             While (RsData.EOF = False)
-                strTest = ""
                 ' Fields follow the title order from ExportAllData: test date, hand, month, the
                 ' four scores, then GetTest_Str 1 to 8.
                 strTest = strPatInfo & "," & CheckNULL(RsData![TestDate].Value)
@@ -1618,14 +1610,12 @@ Public Class Form_Main
             'Web
             wkFolder = "C:\inetpub\wwwroot\"
         Else
-            wkFolder = "c:\"
             wkFolder = Torveno_INI.INI_DataPath & "\"
         End If
 
         ' Dir returns an empty string when the folder is missing, and the data folder is used
         ' instead.
         If Dir(wkFolder, FileAttribute.Directory) = "" Then
-            wkFolder = "c:\"
             wkFolder = Torveno_INI.INI_DataPath & "\"
         End If
 

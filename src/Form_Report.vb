@@ -54,11 +54,9 @@ Public Class Form_Report
             If Dir(pDIR, FileAttribute.Directory) <> "" Then
                 os = "http://localhost/"
             Else
-                os = "file:///c:\"
                 os = "file:///" & Torveno_INI.INI_DataPath & "\"
             End If
         Else
-            os = "file:///c:\"
             os = "file:///" & Torveno_INI.INI_DataPath & "\"
         End If
 

@@ -150,8 +150,6 @@ Partial Public Class Form_Test
             Me.Button_STEP.Enabled = True
         Else
             Dim aRegistered As Boolean
-            Dim aRet As String
-            aRet = Dir(mBackAVIName)
             ' And binds tighter than Or, so the prompt appears if the backup file exists under a
             ' non-empty name, or if a test recording is already held.
             If (Dir(mBackAVIName) <> "" And mBackAVIName <> "" Or TestAVIFileName <> "") Then
@@ -188,11 +186,7 @@ Partial Public Class Form_Test
 
                         'DirectX 8.1の場合に、コーデックを指定する。
                         Dim CompressorList As New Vcl.Strings
-                        Dim aRet2 As Boolean = DsVideoLogger1.VideoCompression.GetCompressorList(CompressorList)
-                        Dim return_list(100) As String
-                        For ii = 0 To CompressorList.Count - 1
-                            return_list(ii) = CompressorList.Item(ii)
-                        Next
+                        DsVideoLogger1.VideoCompression.GetCompressorList(CompressorList)
 
                         Dim Compression As New Mitov.VideoLab.DSVideoCompressionItem
                         ' INI_Encorder is used as an index into the compressor list and must fall
@@ -203,12 +197,12 @@ Partial Public Class Form_Test
                         Me.DsVideoLogger1.VideoCompression.Enabled = True
 
                         'Be sure to direct the Source's filter output, to that of our Video Resizer
-                        aRet2 = Me.DsCapture1.OutputPin.Connect(Me.Resize1.InputPin)
+                        Me.DsCapture1.OutputPin.Connect(Me.Resize1.InputPin)
 
                         ' Then be sure to direct that same Video Resizer output pin
                         ' to the input pin of the logger module, allowing you to save
                         ' both your video & audio in a suited file format for both.
-                        aRet2 = Me.Resize1.OutputPin.Connect(Me.DsVideoLogger1.InputPin)
+                        Me.Resize1.OutputPin.Connect(Me.DsVideoLogger1.InputPin)
 
                         ' Start capturing... This will display the Source's preview image.
                         Me.Resize1.Enabled = True

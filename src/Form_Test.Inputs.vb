@@ -1,7 +1,5 @@
 Option Explicit On 
 
-Imports System.Data.SqlClient
-
 Partial Public Class Form_Test
     Inherits System.Windows.Forms.Form
 
@@ -274,7 +272,7 @@ Partial Public Class Form_Test
                 ' This only checks that the text converts, and the value itself is discarded. CDbl
                 ' fails on non-numeric text and CInt fails beyond the Integer range; both end in
                 ' the Catch. For example, "24.5" passes and "abc" is rejected.
-                i = CInt(CDbl(ComboBox_Jamar01.Text) * 1)
+                i = CInt(CDbl(ComboBox_Jamar01.Text))
             End If
         Catch ex As Exception
             MsgBox(My.Resources.Test_Message2, MsgBoxStyle.Question)
@@ -290,7 +288,7 @@ Partial Public Class Form_Test
 
         Try
             If ComboBox_Jamar02.Text <> "" Then
-                i = CInt(CDbl(ComboBox_Jamar02.Text) * 1)
+                i = CInt(CDbl(ComboBox_Jamar02.Text))
             End If
         Catch ex As Exception
             MsgBox(My.Resources.Test_Message2, MsgBoxStyle.Question)
@@ -304,7 +302,7 @@ Partial Public Class Form_Test
 
         Try
             If ComboBox_Jamar03.Text <> "" Then
-                i = CInt(CDbl(ComboBox_Jamar03.Text) * 1)
+                i = CInt(CDbl(ComboBox_Jamar03.Text))
             End If
         Catch ex As Exception
             MsgBox(My.Resources.Test_Message2, MsgBoxStyle.Question)
@@ -318,7 +316,7 @@ Partial Public Class Form_Test
 
         Try
             If ComboBox_Jamar04.Text <> "" Then
-                i = CInt(CDbl(ComboBox_Jamar04.Text) * 1)
+                i = CInt(CDbl(ComboBox_Jamar04.Text))
             End If
         Catch ex As Exception
             MsgBox(My.Resources.Test_Message2, MsgBoxStyle.Question)
@@ -332,7 +330,7 @@ Partial Public Class Form_Test
 
         Try
             If ComboBox_Jamar05.Text <> "" Then
-                i = CInt(CDbl(ComboBox_Jamar05.Text) * 1)
+                i = CInt(CDbl(ComboBox_Jamar05.Text))
             End If
         Catch ex As Exception
             MsgBox(My.Resources.Test_Message2, MsgBoxStyle.Question)
@@ -346,7 +344,7 @@ Partial Public Class Form_Test
 
         Try
             If ComboBox_Jamar06.Text <> "" Then
-                i = CInt(CDbl(ComboBox_Jamar06.Text) * 1)
+                i = CInt(CDbl(ComboBox_Jamar06.Text))
             End If
         Catch ex As Exception
             MsgBox(My.Resources.Test_Message2, MsgBoxStyle.Question)

@@ -8,7 +8,6 @@ Partial Public Class Form_Test
     Private Sub Form_Test_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strBuf As String
         Dim lMonths As Long
-        Dim Item02 As String
         Dim Rs_AviTest As ADODB.Recordset
 
         ' mShow stays True while the controls are filled below and is cleared only at the end of
@@ -52,8 +51,6 @@ Partial Public Class Form_Test
                     TextBox_Test02.Text = .Fields("TestDate").Value
                     TextBox_Test03.Text = .Fields("Test_Person").Value
                     mBackAVIName = CheckNULL(.Fields("AVIFileName").Value)
-
-                    Item02 = Dir(mBackAVIName)
 
                     ' The replay button is shown only when a file name is stored and that file is
                     ' still on disk.

@@ -270,7 +270,7 @@ Partial Public Class Form_Test
                 ' The conversion only checks that the text is numeric, and the result is
                 ' discarded. KeyPress limits typing to digits, so this mainly catches pasted text.
                 ' Clearing the box raises TextChanged again with "", which skips the check.
-                i = CDbl(TextBox2.Text) * 1
+                i = CDbl(TextBox2.Text)
             End If
         Catch ex As Exception
             MsgBox(My.Resources.Test_Message2, MsgBoxStyle.Question)
