@@ -140,11 +140,11 @@ Public Class Capture1
         Return lCnt
     End Function
 
-    Public Function GetMediaTypeName1(ByVal aStr As String) As String
+    Public Function GetMediaTypeName(ByVal aStr As String) As String
         Return DSUtility.GetMediaTypeName(aStr)
     End Function
 
-    Public Function CompGUIDString1(ByVal aStr As String) As Boolean
+    Public Function IsVideoInfoFormat(ByVal aStr As String) As Boolean
         Return DSUtility.CompGUIDString(aStr, DSConst.FormatTypeGUID.FORMAT_VideoInfo)
     End Function
 

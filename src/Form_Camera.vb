@@ -137,9 +137,9 @@ Public Class Form_Camera
     Private Sub Form_Camera_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         'FormClosin時borCheck用 録画中は閉じない
         Dim bRet As Boolean
-        Dim Cap As Vcl.Strings
-        Dim MySet As Mitov.VideoLab.DSVideoCompressionItem
-        Dim Fm As Long
+        Dim CompressorList As Vcl.Strings
+        Dim Compression As Mitov.VideoLab.DSVideoCompressionItem
+        Dim FramesCount As Long
         isSampling = False
         isPlay = False
 
@@ -169,13 +169,13 @@ Public Class Form_Camera
                         Resize1.Width = 640
                     End If
 
-                    Cap = New Vcl.Strings
-                    DsVideoLogger1.VideoCompression.GetCompressorList(Cap)
-                    MySet = New Mitov.VideoLab.DSVideoCompressionItem
+                    CompressorList = New Vcl.Strings
+                    DsVideoLogger1.VideoCompression.GetCompressorList(CompressorList)
+                    Compression = New Mitov.VideoLab.DSVideoCompressionItem
                     ' INI_Encorder is an index into the compressor list and must lie between 0 and
-                    ' Cap.Count - 1.
-                    MySet.Compressor = Cap(Torveno_INI.INI_Encorder)
-                    DsVideoLogger1.VideoCompression.Compressions.Add(MySet)
+                    ' CompressorList.Count - 1.
+                    Compression.Compressor = CompressorList(Torveno_INI.INI_Encorder)
+                    DsVideoLogger1.VideoCompression.Compressions.Add(Compression)
                     DsVideoLogger1.VideoCompression.Enabled = True
                     'VideoResizeの入力ピンをVideoCaptureの出力ピンに接続
                     DsCapture1.OutputPin.Connect(Resize1.InputPin)
@@ -208,8 +208,8 @@ Public Class Form_Camera
                     DsVideoPlayer1.Start()
 
                     ' The seek bar works in frame numbers, from 0 to FramesCount.
-                    Fm = DsVideoPlayer1.FramesCount
-                    TrackBar1.Maximum = CInt(Fm)
+                    FramesCount = DsVideoPlayer1.FramesCount
+                    TrackBar1.Maximum = CInt(FramesCount)
                     DsVideoPlayer1.CurrentFrame = 0
                     TrackBar1.Value = 0
                     ' The player is resumed so that it is really playing, matching isPlay = True

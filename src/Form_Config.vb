@@ -347,11 +347,11 @@ Public Class Form_Config
             For i = 0 To cnt - 1
                 Dim fi As DSUtility.FORMATINFORMATION = gCam.mFmtList(i)
                 Dim sb As New System.Text.StringBuilder
-                If gCam.CompGUIDString1(fi.FormatType.ToString) Then
-                    sb.AppendFormat("{0} : ", gCam.GetMediaTypeName1(fi.SubType.ToString))
+                If gCam.IsVideoInfoFormat(fi.FormatType.ToString) Then
+                    sb.AppendFormat("{0} : ", gCam.GetMediaTypeName(fi.SubType.ToString))
                     sb.AppendFormat("{0} x {1}", fi.VideoSize.Width, fi.VideoSize.Height)
                 Else
-                    ' Formats failing CompGUIDString1 are listed as "[x]", and the format handler
+                    ' Formats failing IsVideoInfoFormat are listed as "[x]", and the format handler
                     ' refuses them.
                     sb.AppendFormat("[x]")
                 End If

@@ -43,7 +43,7 @@ Public Class Form_Report
     Private Sub Report_without_COMP()
         Dim i As Integer
         Dim n As String
-        Dim os As String
+        Dim imageRoot As String
         Dim wk_p As New List(Of Microsoft.Reporting.WinForms.ReportParameter)
         Dim pDIR As String
 
@@ -52,12 +52,12 @@ Public Class Form_Report
         If GetOS() = 1 Then
             pDIR = "C:\inetpub\wwwroot" & "\"
             If Dir(pDIR, FileAttribute.Directory) <> "" Then
-                os = "http://localhost/"
+                imageRoot = "http://localhost/"
             Else
-                os = "file:///" & Torveno_INI.INI_DataPath & "\"
+                imageRoot = "file:///" & Torveno_INI.INI_DataPath & "\"
             End If
         Else
-            os = "file:///" & Torveno_INI.INI_DataPath & "\"
+            imageRoot = "file:///" & Torveno_INI.INI_DataPath & "\"
         End If
 
 
@@ -101,8 +101,8 @@ Public Class Form_Report
                 n = "p_h" & i
                 .Add(New ReportParameter(n, mData(i, 15)))
             Next
-            If os <> "" Then
-                .Add(New ReportParameter("p_ImagePath", os & "Torveno_test.png"))
+            If imageRoot <> "" Then
+                .Add(New ReportParameter("p_ImagePath", imageRoot & "Torveno_test.png"))
             Else
                 .Add(New ReportParameter("p_ImagePath", ""))
             End If
