@@ -3,9 +3,8 @@ Imports System.Windows.Forms
 Module DSModule
     Function IsCameraOnPC() As Boolean
         Try
-            Dim v = DShowLib.DSUtility.EnumFilters(DShowLib.DSConst.FilterCategoryGUID.CLSID_VideoInputDeviceCategory)
-            Dim l As Integer = v.Count
-            If l = 0 Then
+            Dim devices = DShowLib.DSUtility.EnumFilters(DShowLib.DSConst.FilterCategoryGUID.CLSID_VideoInputDeviceCategory)
+            If devices.Count = 0 Then
                 Return False
             Else
                 Return True

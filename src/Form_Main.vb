@@ -756,10 +756,9 @@ Public Class Form_Main
 
         ' 月毎にソートする、右手左手で分けてソートすると文字列のソートアルゴリズムを入れる必要がある
         n = aDataCount / 2
-        ' aDataCount is always even, so n is the number of records. The arrays get n+1 slots so
+        ' aDataCount is always even, so n is the number of records. The array gets n+1 slots so
         ' the right shift below can write index n. A value of -1 marks a slot not filled yet.
         Dim order_month(n) As Integer
-        Dim Month(n) As Integer
 
         ' 配列初期化
         For i = 0 To n
@@ -787,7 +786,6 @@ Public Class Form_Main
                 order_month(n + 1 - j) = order_month(n - j)
             Next
             order_month(InsertCount) = i
-            Month(InsertCount) = NewMonth
             m = m + 1
         Next
         ' Copies both side slots of each record in sorted order. SetGraph joins points in this
@@ -821,14 +819,9 @@ Public Class Form_Main
         Dim Undo_Side_Num(2) As String
         Dim Chikaku_Side_Num(2) As Double
         Dim Grip_Ave_NoStr(2) As Double
-        Dim wkTestDate As String
         Dim wkTestHand As String
         Dim wkMonth As String
         Dim wkHand_Left_Right As String
-        Dim wkGender As String
-        Dim wkPatName As String
-        Dim wkPatID As String
-        Dim wkTestPerson As String
 
         i = 0
         DataCount = 0
@@ -847,13 +840,8 @@ Public Class Form_Main
             ResultView.Items(i).SubItems.Add(Hand_STR(RsData![Test_hand].Value))
             ResultView.Items(i).SubItems.Add(CheckNULL(RsData![Month].Value) & My.Resources.Unit_Month & "(" & CheckNULL(CInt(RsData![Month].Value) * 4 & My.Resources.Unit_Week & ")"))
             wkHand_Left_Right = CheckNULL(RsData![Test_Side].Value)
-            wkTestDate = CheckNULL(RsData![TestDate].Value)
             wkTestHand = Hand_STR(RsData![Test_hand].Value)
             wkMonth = CheckNULL(RsData![Month].Value)
-            wkGender = Gender_Str(CInt(CurrentPatient.Gender))
-            wkPatName = CurrentPatient.PatientName
-            wkPatID = CurrentPatient.PatientID
-            wkTestPerson = RsData![Test_Person].Value
 
             SEMES_Score(1) = CheckField(RsData![SMS_01].Value)
             SEMES_Score(2) = CheckField(RsData![SMS_02].Value)

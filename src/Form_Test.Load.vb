@@ -8,7 +8,6 @@ Partial Public Class Form_Test
     Private Sub Form_Test_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strBuf As String
         Dim lMonths As Long
-        Dim Rs_AviTest As ADODB.Recordset
 
         ' mShow stays True while the controls are filled below and is cleared only at the end of
         ' Load.

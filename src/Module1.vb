@@ -171,9 +171,6 @@ Module Module1
                                 MyBuffer.Capacity, Torveno_INI.FileName)
         Torveno_INI.INI_DataPath = MyBuffer.ToString
 
-        Dim LocaleBuf As String
-        LocaleBuf = My.Application.UICulture.Name
-
         ' The UI culture must be switched before the My.Resources lookups below, because they read
         ' the current UI culture. 0 selects the neutral resources, 1 selects English, and any
         ' other value leaves the culture unchanged.
