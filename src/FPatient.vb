@@ -150,13 +150,13 @@ Public Class FPatient
                     RsPatient2.Update()
                     RsPatient2.Close()
 
-                    MsgBox((My.Resources.patient_Message1), MsgBoxStyle.Information)
+                    MsgBox(My.Resources.patient_Message1, MsgBoxStyle.Information)
                     NewPatientResistered = True
                     Pat_Updated = True
 
                     Me.Close()
                 Else
-                    MsgBox((My.Resources.patient_Message2), MsgBoxStyle.Critical)
+                    MsgBox(My.Resources.patient_Message2, MsgBoxStyle.Critical)
                 End If
             Else
                 '更新の時  OK
@@ -181,13 +181,13 @@ Public Class FPatient
                     RsPatient2.Update()
                     RsPatient2.Close()
 
-                    MsgBox((My.Resources.patient_Message1), MsgBoxStyle.Information)
+                    MsgBox(My.Resources.patient_Message1, MsgBoxStyle.Information)
                     NewPatientResistered = False
                     Pat_Updated = True
 
                     Me.Close()
                 Else
-                    MsgBox((My.Resources.patient_Message2), MsgBoxStyle.Critical)
+                    MsgBox(My.Resources.patient_Message2, MsgBoxStyle.Critical)
                 End If
             End If
         Finally
@@ -214,7 +214,7 @@ Public Class FPatient
             Try
                 dt = CDate(TextBox5.Text)   '日付の値チェック
             Catch ex As Exception
-                MsgBox((My.Resources.patient_Message3), MsgBoxStyle.Critical)
+                MsgBox(My.Resources.patient_Message3, MsgBoxStyle.Critical)
                 CheckField = False
             End Try
         End If
@@ -226,7 +226,7 @@ Public Class FPatient
             ' FileName returns a full path, and that path is what gets saved. Filter index 1
             ' selects JPEG.
             .InitialDirectory = My.Application.Info.DirectoryPath
-            .Filter = ("Jpeg files (*.jpg)|*.jpg|Bitmap files (*.bmp)|*.bmp|All files (*.*)|*.*")
+            .Filter = "Jpeg files (*.jpg)|*.jpg|Bitmap files (*.bmp)|*.bmp|All files (*.*)|*.*"
             .FileName = ""
             .FilterIndex = 1
             .RestoreDirectory = True
@@ -257,7 +257,7 @@ Public Class FPatient
             Try
                 Dim dt As Date = CDate(TextBox5.Text)   '日付の値チェック
             Catch ex As Exception
-                MsgBox((My.Resources.patient_Message3), MsgBoxStyle.Critical)
+                MsgBox(My.Resources.patient_Message3, MsgBoxStyle.Critical)
                 TextBox5.Text = ""
                 TextBox5.Focus()
             End Try
@@ -306,7 +306,7 @@ Public Class FPatient
                 Button_STEP.Enabled = False
             End If
         Else
-            MsgBox((My.Resources.patient_Message4), MsgBoxStyle.Critical)
+            MsgBox(My.Resources.patient_Message4, MsgBoxStyle.Critical)
 
             Exit Sub
         End If

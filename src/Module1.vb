@@ -500,7 +500,7 @@ Module Module1
     Public Function Check_Jamar(ByRef aValue As Object) As String
 
         If (IsDBNull(aValue)) Then
-            Return CStr(0)
+            Return "0"
 
         Else
             Return aValue
