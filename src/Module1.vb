@@ -446,7 +446,7 @@ Module Module1
         Public Out_ID As String
         Public Out_Gender As String
         Public Out_Person As String
-        Public Out_DDD As String
+        Public Out_TestDate As String
         Public Out_Side As String
         Public Out_Undo1 As Double
         Public Out_Undo2 As Double

@@ -14,7 +14,7 @@ Public Class OutTestData
     Public Out_ID As String
     Public Out_Gender As String     '性別
     Public Out_Person As String     '検診対象者
-    Public Out_DDD As String        '検診日付
+    Public Out_TestDate As String   '検診日付
     Public Out_Side As String       '検診側
 
     ''' <summary>
@@ -182,7 +182,7 @@ Public Class OutTestData
         End If
 
         Out_Side = CheckNULL(RsData.Fields("Test_Side").Value)
-        Out_DDD = CheckNULL(RsData.Fields("TestDate").Value)
+        Out_TestDate = CheckNULL(RsData.Fields("TestDate").Value)
         Out_Hand = Hand_STR(RsData.Fields("Test_hand").Value)
         Out_Month = CheckNULL(RsData.Fields("Month").Value)
         Out_Person = RsData.Fields("Test_Person").Value
