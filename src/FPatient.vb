@@ -220,7 +220,7 @@ Public Class FPatient
         End If
     End Function
 
-    Private Sub Button_NewPatient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Browse.Click                 '選択ボタン
+    Private Sub Button_Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Browse.Click                 '選択ボタン
 
         With OpenFileDialog
             ' FileName returns a full path, and that path is what gets saved. Filter index 1
@@ -243,7 +243,7 @@ Public Class FPatient
         End With
     End Sub
 
-    Private Sub Btn_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Cancel.Click
+    Private Sub Button_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Cancel.Click
         Me.Close()
     End Sub
 

@@ -198,7 +198,7 @@ Public Class Form_Config
 
     End Sub
 
-    Private Sub Button_NewPatient_Click(sender As System.Object, e As System.EventArgs) Handles Button_Browse.Click
+    Private Sub Button_Browse_Click(sender As System.Object, e As System.EventArgs) Handles Button_Browse.Click
         Dim path As String
         Dim flname As String
 

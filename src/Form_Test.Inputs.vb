@@ -5,7 +5,7 @@ Partial Public Class Form_Test
 
     Private Sub ChangeListButton()
         ' Clears every sensory, 2PD, MMT and checklist entry before the enable rules are applied,
-        ' so no value from the previous assessment type carries over into the new one.
+        ' so no value from the previous side carries over into the new one.
         ComboBox_Semes01.SelectedIndex = -1
         ComboBox_Semes02.SelectedIndex = -1
         ComboBox_Semes03.SelectedIndex = -1
